@@ -40,7 +40,7 @@ Partial Public Class Form1
 
             'strip out file path and txt modifier
 
-            strList = Replace(strList, strPath & "\", "")
+            strList = System.IO.Path.GetFileName(strList)
             ' Replace drops every ".txt" in the name, not just the extension, and non-.txt files
             ' are listed too; cmdShow rebuilds the path by appending ".txt", so a listed name must
             ' map back to its file that way.
