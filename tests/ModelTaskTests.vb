@@ -1,0 +1,97 @@
+Imports System.IO
+Imports Xunit
+Imports GWTaskManager.GWTaskManager
+
+' A sub-catchment of the example folder after AcceptWatershed's model run. The batch's relaunch of
+' GWTaskmanager.exe is left out (no copy of it here); the tests run the second stage themselves.
+Public Class ModelFolder
+    Public ReadOnly Dir As String = Example("workdir")
+    Public Sub New()
+        File.Delete(Dir & "GWTaskmanager.exe")
+        CreateNetwork(Dir, "5", "100")
+        WaitGone(Dir & "NotDone.txt")
+        File.WriteAllText(Dir & "utmzone.txt", "16")
+        CreateSubCatch(Dir, "500615", "4500285")
+        AcceptWatershed(Dir, "Onsite1p_thy", "Offsite1_0thy", False)
+        Dim until As Date = Date.Now.AddSeconds(60)
+        Do Until File.Exists(Dir & "absFLoss.asc") AndAlso Not Process.GetProcesses().Any(Function(p) p.ProcessName.StartsWith("python"))
+            Threading.Thread.Sleep(200)
+            If Date.Now > until Then Exit Do
+        Loop
+    End Sub
+End Class
+
+Public Class ModelTaskTests
+    Implements IClassFixture(Of ModelFolder)
+
+    Private ReadOnly Dir As String
+
+    Public Sub New(folder As ModelFolder)
+        Dir = folder.Dir
+    End Sub
+
+    <Fact>
+    Public Sub AcceptWatershedRunsTheModelAndItsSecondStageWritesTheReports()
+        Dim bat = File.ReadAllLines(Dir & "runwepp.bat")
+        Assert.Equal(Dir & "climport.exe *.cli 0 1", bat(1))
+        Assert.Equal(Dir & "\GWTaskmanager.exe", bat(bat.Length - 3))
+        Assert.Equal({Dir, "AcceptWatershed2", "Onsite1p_thy", "Offsite1_0thy", "False"}, File.ReadAllLines(Dir & "task.txt"))
+        File.WriteAllText(Dir & "NotDone.txt", "")
+        Directory.SetCurrentDirectory(Dir)
+        Using answers As New Dialogs("", "", "", "", "Offsite1_b")
+            Directory.CreateDirectory(Dir & "Offsite1_0thy")
+            Main()
+            Assert.EndsWith("[Onsite1p_thy]", answers.Seen(1))
+            Assert.Contains("File exists", answers.Seen(3))
+        End Using
+        Dim names = File.ReadAllLines(Dir & "gridnames.txt")
+        Assert.Equal({Dir & "Onsite1p_thy", Dir & "Offsite1_b"}, {names(1), names(3)})
+        Assert.StartsWith(Dir & "AbsSL_", names(0))
+        Assert.Equal(File.ReadAllText(Dir & "summary.txt"), File.ReadAllText(Dir & "Reports/Onsite1p_thy_summary.txt"))
+        Assert.True(File.Exists(Dir & "Reports/Offsite1_b_return_periods.txt") And File.Exists(Dir & "Reports/Offsite1_b_events.txt"))
+        Dim report = File.ReadAllLines(Dir & "Reports/Offsite1_b_summary.txt")
+        Dim model = File.ReadAllLines(Dir & "topaz2wepp.txt").Skip(1).Where(Function(l) Not l.StartsWith("#")).Select(Function(l) l.Split({"   "}, StringSplitOptions.None)).ToList()
+        Dim hill = model.First(Function(f) CInt(f(0)) Mod 10 <> 4)
+        Dim chan = model.Last()
+        Assert.Contains(report, Function(l) l.StartsWith("Hill " & hill(1) & " (" & hill(0) & ") "))
+        Assert.Contains(report, Function(l) l.StartsWith("Channel " & chan(1) & " (" & chan(0) & ") "))
+        Assert.True(File.Exists(Dir & "defaultcmd2.txt"))
+        Assert.False(File.Exists(Dir & "runwepp.bat") Or File.Exists(Dir & "NotDone.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub WEPPonHillWritesTheProjectOfAHillAndOfAChannel()
+        Dim wepp As String = Dir & "wepp/"
+        WEPPonHillslope(Dir, "500165", "4500885", wepp)
+        Dim hill As String = CheckCellData(Dir, "500165", "4500885")
+        Dim prj = File.ReadAllLines(wepp & "Data/Projects/geowepp.prj")
+        Dim own = File.ReadAllLines(Dir & "hill_" & hill & ".prj")
+        Assert.Equal(40, prj.Length)
+        Assert.Equal("Name = " & hill, prj(4))
+        Assert.Equal(own(10), prj(10) & ".0")
+        Assert.Equal({own(0), own(3), own(15), own(21)}, {prj(0), prj(3), prj(15), prj(21)})
+        Assert.Equal("}", prj(39))
+        Assert.True(File.Exists(wepp & "DATA/SLOPES/hill_" & hill & ".slp"))
+        Assert.True(File.Exists(Dir & "yes.txt"))
+
+        WEPPonHillslope(Dir, "500615", "4500285", wepp)
+        Dim chan As String = CheckCellData(Dir, "500615", "4500285")
+        prj = File.ReadAllLines(wepp & "Data/Projects/geowepp.prj")
+        Assert.Equal(File.ReadAllLines(Dir & "chan_" & chan & ".prj"), prj)
+        Assert.Equal("   File = chan_" & chan & ".slp", prj(12))
+        Assert.Equal("Length = " & CSng(File.ReadAllLines(Dir & "chan_" & chan & ".slp")(3).Split(" "c)(1)), prj(10))
+    End Sub
+
+    <Fact>
+    Public Sub ConvertToTValueSortsLossIntoTenClasses()
+        Dim d As String = NewFolder()
+        Dim values = {"-9999", "-2.5", "-2", "-0.1", "0", "0.5", "0.6", "1", "1.5", "2", "3", "4", "6", "8", "8.1"}
+        File.WriteAllText(d & "loss.arc", "ncols 15" & vbLf & "nrows 1" & vbLf & "xllcorner 0" & vbLf & "yllcorner 0" & vbLf & "cellsize 1" & vbLf & "nodata_value -9999" & vbLf & String.Join(" ", values) & vbLf)
+        ConvertToTValue(d & "loss.asc", d & "loss.arc", 2, "False")
+        Assert.Equal("-9999 1 2 2 3 3 4 4 5 6 7 7 8 9 10 ", File.ReadAllLines(d & "loss.asc")(6))
+        ' English units: 0.466 of each value, nodata kept.
+        ConvertToTValue(d & "loss.asc", d & "loss.arc", 2, "True")
+        Assert.Equal("-9999 2 2 2 3 3 3 3 4 4 5 6 7 7 7 ", File.ReadAllLines(d & "loss.asc")(6))
+    End Sub
+
+End Class
