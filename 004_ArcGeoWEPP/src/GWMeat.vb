@@ -470,8 +470,8 @@ L0:
         ReDim LayerName(Rows, Columns)
         'This loads a default value of -999 into all cell positions
         'Also loads the text string of "Null" into the layer names.
-        For i = 0 To Rows - 1
-            For j = 0 To Columns - 1
+        For i = 0 To Rows
+            For j = 0 To Columns
                 LayerCodes(i, j) = NoDataVal
                 LayerName(i, j) = "Null"
             Next
@@ -479,8 +479,8 @@ L0:
         'Now load the data read from the file. 265 and 228 are values for columns and rows
         'on the major grid, not the specific test file that we would use.  Each cell will
         'have to have its layer code (Codes) determined and the Layername stored for mapping
-        For i = 0 To Rows - 1
-            For j = 0 To Columns - 1
+        For i = 0 To Rows
+            For j = 0 To Columns
                 Flag = False 'print mode is on
                 tmpval = Grid(i, j) 'tmpval stores value of the layer at row i column j
                 'Layer names can usually be found in a cell "next" to a cell with a name
@@ -497,8 +497,8 @@ L0:
                     End If
                     LayerName(i, j) = SoilLayer
                     'Script to clear and eliminate layer code vestiges from the matrix (Grid)
-                    For k = 0 To Rows - 1
-                        For l = 0 To Columns - 1
+                    For k = 0 To Rows
+                        For l = 0 To Columns
                             If Grid(k, l) = tmpval Then Grid(k, l) = NoDataVal
                         Next
                     Next
@@ -509,8 +509,8 @@ L0:
         WriteFile = IO.File.CreateText(DesFile)
         ' The first line of the output is its own path.
         WriteFile.WriteLine(DesFile)
-        For i = 0 To Rows - 1
-            For j = 0 To Columns - 1
+        For i = 0 To Rows
+            For j = 0 To Columns
                 If Not LayerCodes(i, j) = NoDataVal Then
                     ' Land entries put a space between code and name, and all others use two
                     ' commas, e.g. "3,,Keith Soil".

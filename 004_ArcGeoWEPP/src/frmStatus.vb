@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Status display whose designer removes the control box, so users cannot close it.
 ''' </summary>
-Public Class Status
+Public Class frmStatus
     Inherits System.Windows.Forms.Form
 
     Public Sub New()

@@ -1,4 +1,4 @@
-Partial Class Status
+Partial Class frmStatus
     Inherits System.Windows.Forms.Form
 
 #Region " Windows Form Designer generated code "
@@ -19,28 +19,28 @@ Partial Class Status
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtStatus As System.Windows.Forms.TextBox
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
-        Me.TextBox1 = New System.Windows.Forms.TextBox
+        Me.txtStatus = New System.Windows.Forms.TextBox
         Me.SuspendLayout()
         '
-        'TextBox1
+        'txtStatus
         '
-        Me.TextBox1.BackColor = System.Drawing.SystemColors.Menu
-        Me.TextBox1.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.TextBox1.Multiline = True
-        Me.TextBox1.Name = "TextBox1"
-        Me.TextBox1.Size = New System.Drawing.Size(296, 280)
-        Me.TextBox1.TabIndex = 0
-        Me.TextBox1.Text = ""
+        Me.txtStatus.BackColor = System.Drawing.SystemColors.Menu
+        Me.txtStatus.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.txtStatus.Multiline = True
+        Me.txtStatus.Name = "txtStatus"
+        Me.txtStatus.Size = New System.Drawing.Size(296, 280)
+        Me.txtStatus.TabIndex = 0
+        Me.txtStatus.Text = ""
         '
-        'Status
+        'frmStatus
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(292, 273)
         Me.ControlBox = False
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.TextBox1})
-        Me.Name = "Status"
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.txtStatus})
+        Me.Name = "frmStatus"
         Me.Text = "GeoWEPP Status"
         Me.ResumeLayout(False)
 

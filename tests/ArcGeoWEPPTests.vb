@@ -1,0 +1,70 @@
+Imports System.IO
+Imports Xunit
+Imports ArcGeoWEPP
+
+Public Class ArcGeoWEPPTests
+
+    Private Shared Function Grid(rows As String()) As String
+        Return "ncols " & rows(0).Split(" "c).Length & vbLf & "nrows " & rows.Length & vbLf & "xllcorner 0" & vbLf & "yllcorner 0" & vbLf & "cellsize 30" & vbLf & "NODATA_value -9999" & vbLf & String.Join(vbLf, rows) & vbLf
+    End Function
+
+    <Fact>
+    Public Sub CreateTMPDEM1DATMarksHolesAndLowersTheEdgeOfTheValidArea()
+        Dim d As String = NewFolder()
+        File.WriteAllText(d & "dem.asc", Grid({"-9999 -9999 -9999 -9999 -9999", "-9999 50 40 45 -9999", "-9999 48 0.5 44 -9999", "-9999 47 30 46 -9999", "-9999 49 35 42 -9999", "-9999 -9999 -9999 -9999 -9999"}))
+        Using answers As New Dialogs("OK")
+            GWMeat.CreateTMPDEM1DAT(d)
+            Assert.Contains("DEM_Holes_Report.txt", answers.Seen.Single())
+        End Using
+        Assert.Equal("Holes (negative elevation cells) have been located at: " & vbCrLf & "row 2; column 2" & vbCrLf, File.ReadAllText(d & "DEM_Holes_Report.txt"))
+        Dim rows = File.ReadAllLines(d & "tmpdem1.dat")
+        Assert.Equal("NODATA_value -9999", rows(5))
+        Assert.Equal(" -9999 30 30 30 -9999 ", rows(7))
+        Assert.Equal(" -9999 30 -9999 30 -9999 ", rows(8))
+        Assert.Equal(" -9999 30 30 30 -9999 ", rows(10))
+    End Sub
+
+    <Fact>
+    Public Sub MapTextFileListsEveryCodeOnceTheLastRowAndColumnIncluded()
+        Dim d As String = NewFolder()
+        Dim rows = {"1 1 2 7", "-9999 2 2 2", "1 1 2 8"}
+        File.WriteAllText(d & "soilsmap.asc", Grid(rows))
+        GWMeat.MapTextFile(d & "soilsmap.asc", "soil")
+        Assert.Equal({d & "soilsmap.txt", "1,,Keith Soil", "2,,Keith Soil", "7,,Keith Soil", "8,,Keith Soil"}, File.ReadAllLines(d & "soilsmap.txt"))
+        File.WriteAllText(d & "landcov.asc", Grid(rows))
+        GWMeat.MapTextFile(d & "landcov.asc", "land")
+        Assert.Equal({d & "landcov.txt", "1 Grass", "2 Grass", "7 Grass", "8 Grass"}, File.ReadAllLines(d & "landcov.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub UserLegendFileWritesCodeAndDescriptionLines()
+        Dim d As String = NewFolder()
+        File.WriteAllText(d & "landcov.txt", "Code Description" & vbLf & "3 Tall  grass" & vbLf & "<p>skipped" & vbLf & "5,Forest" & vbLf)
+        Dim form As New OwnASCII
+        form.UserLegendFile(d & "landcov.txt", "Land")
+        Assert.Equal({"3", "Tall  grass", "5", "Forest"}, File.ReadAllLines(d & "landcovlegend.txt"))
+        form.UserLegendFile(d & "landcov.txt", "Soil")
+        Assert.Empty(File.ReadAllText(d & "landcovlegend.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub CreateCMD2TXTNamesTheModelFolder()
+        Dim d As String = NewFolder()
+        GWMeat.CreateCMD2TXT(d, "/opt/wepp/")
+        Dim lines = File.ReadAllLines(d & "cmd2.txt")
+        Assert.Equal(15, lines.Length)
+        Assert.Equal({"Root = /opt/wepp/", "soil = ""KEITH.sol""", "end of file"}, {lines(0), lines(3), lines(14)})
+    End Sub
+
+    <Fact>
+    Public Sub CreateNetworkRunsTheNetworkBatchOnTheProjectsDem()
+        Dim d As String = Example("workdir")
+        File.Move(d & "dem.asc", d & "tmpdem1.dat")
+        GWMeat.CreateNetwork(d, "5", "100")
+        Assert.Equal("    1         5                             100", File.ReadAllText(d & "csa.inp"))
+        Assert.Equal(d & "dednm.exe <one.inp", File.ReadAllLines(d & "network.bat")(2))
+        WaitGone(d & "NotDone.txt")
+        Assert.Equal(File.ReadAllLines(d & "tmpdem1.dat").Take(6), File.ReadAllLines(d & "netful.asc").Take(6))
+    End Sub
+
+End Class
