@@ -47,7 +47,7 @@ Partial Public Class frmStaCli
         txtPPrec10.Text = lblMeanP10.Text
         txtPPrec11.Text = lblMeanP11.Text
         txtPPrec12.Text = lblMeanP12.Text
-        cmdChgMeanP.Text = lblAnnualMeanPrec.Text
+        cmdChgAnnMeanP.Text = lblAnnualMeanPrec.Text
         txtPWetDays1.Text = lblNumWetD1.Text
         txtPWetDays2.Text = lblNumWetD2.Text
         txtPWetDays3.Text = lblNumWetD3.Text
@@ -60,7 +60,7 @@ Partial Public Class frmStaCli
         txtPWetDays10.Text = lblNumWetD10.Text
         txtPWetDays11.Text = lblNumWetD11.Text
         txtPWetDays12.Text = lblNumWetD12.Text
-        cmdChgNumWDs.Text = lblAnnualWetD.Text
+        cmdChgAnnNumWDs.Text = lblAnnualWetD.Text
 
         Exit Sub
 ECClearStaCli:
@@ -355,7 +355,7 @@ EClapseRate:
                 txtPPrec10.Text = lblMeanP10.Text
                 txtPPrec11.Text = lblMeanP11.Text
                 txtPPrec12.Text = lblMeanP12.Text
-                cmdChgMeanP.Text = lblAnnualMeanPrec.Text
+                cmdChgAnnMeanP.Text = lblAnnualMeanPrec.Text
             End If
         Else 'change column values
             SMeanP(0) = txtPPrec1.Text

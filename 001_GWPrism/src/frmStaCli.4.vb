@@ -181,6 +181,63 @@ ErrorHandlerSub:
         End If
     End Sub
 
+    ''' <summary>
+    ''' Writes the modified climate as a PAR file in the project, named by txtMCliFile: the lines of
+    ''' the station's file with the modified location and elevation, MEAN P as the month's
+    ''' precipitation over its wet days, P(W/D) such that the month has the modified wet days while
+    ''' P(W/W) keeps its value, and the modified temperatures; every other line as it was. Then the
+    ''' program ends as Exit does.
+    ''' </summary>
+    Private Sub cmdAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAccept.Click
+
+        On Error GoTo ErrorHandlerSub
+
+        Dim Lines() As String = IO.File.ReadAllLines(CliFileName)
+        Dim MeanP(11), PWetDry(11), MaxT(11), MinT(11) As Double
+        Dim WetDays, Fraction As Double
+        Dim Count As Integer
+
+        For Count = 0 To 11
+            WetDays = CDbl(Controls.Find("txtPWetDays" & (Count + 1), True)(0).Text)
+            MeanP(Count) = CDbl(Controls.Find("txtPPrec" & (Count + 1), True)(0).Text) / WetDays
+            Fraction = WetDays / DaysInMonth(Count)
+            PWetDry(Count) = Fraction * (1 - PWW(Count + 1)) / (1 - Fraction)
+            MaxT(Count) = CDbl(Controls.Find("txtPMaxT" & (Count + 1), True)(0).Text)
+            MinT(Count) = CDbl(Controls.Find("txtPMinT" & (Count + 1), True)(0).Text)
+        Next
+
+        Lines(1) = SetParValue(Lines(1), "LATT", LatitudeString(Format(CDbl(lblMLat.Text), "0.00")))
+        Lines(1) = SetParValue(Lines(1), "LONG", LongtitudeString(Format(-CDbl(lblMLong.Text), "0.00")))
+        Lines(2) = SetParValue(Lines(2), "ELEVATION", Format(CDbl(lblMElev.Text), "0") & ".")
+        For Count = 3 To Lines.Length - 1
+            Select Case Trim(Mid(Lines(Count), 1, 8))
+                Case "MEAN P"
+                    Lines(Count) = ParRow(Lines(Count), MeanP)
+                Case "P(W/D)"
+                    Lines(Count) = ParRow(Lines(Count), PWetDry)
+                Case "TMAX AV"
+                    Lines(Count) = ParRow(Lines(Count), MaxT)
+                Case "TMIN AV"
+                    Lines(Count) = ParRow(Lines(Count), MinT)
+            End Select
+        Next
+        IO.File.WriteAllLines(ProjectDir & Trim(txtMCliFile.Text) & ".par", Lines)
+
+        IO.File.Delete(ProjectDir & "NotDone.txt")
+        End
+
+        Exit Sub
+
+ErrorHandlerSub:
+        MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECAccept", MsgBoxStyle.Critical, "Error")
+        ExitPrism()
+    End Sub
+
+    ' A PAR row's label with twelve new values in its 6-character columns, two decimals each.
+    Private Function ParRow(ByVal Line As String, ByVal Values() As Double) As String
+        Return Mid(Line, 1, 8) & String.Concat(Values.Select(Function(v) String.Format("{0,6:F2}", v))) & Mid(Line, 81)
+    End Function
+
     Private Sub frmStaCli_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub

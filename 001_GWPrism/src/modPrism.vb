@@ -548,15 +548,154 @@ ErrorHandlerSub:
     End Sub
 
 
+    ''' <summary>
+    ''' Sets CliFileName to the station parameter file in Prism_Files\Prism_Par nearest the outlet,
+    ''' by the LATT and LONG on each file's second line.
+    ''' </summary>
     Public Sub GettingClimateFile()
 
         On Error GoTo ErrorHandlerSub
+
+        Dim Nearest As Double = Double.MaxValue
+        Dim Distance As Double
+        Dim Location As String
+
+        For Each ParFile As String In IO.Directory.GetFiles(GeoWEPPDir & "Prism_Files\Prism_Par")
+            Location = IO.File.ReadAllLines(ParFile)(1)
+            Distance = (ParValue(Location, "LATT") - CDbl(OutletLat)) ^ 2 + (ParValue(Location, "LONG") - CDbl(OutletLong)) ^ 2
+            If Distance < Nearest Then
+                Nearest = Distance
+                CliFileName = ParFile
+            End If
+        Next
 
         Exit Sub
 
 ErrorHandlerSub:
         MsgBox("An Internal Error has occurred. Try PRISM again; " _
                + "if another error occured, please contact developers. ECGetParZIP", MsgBoxStyle.Critical, "Error")
+        End
+    End Sub
+
+    ''' <summary>
+    ''' Fills CliStation from the station parameter file CliFileName, in the CLIGEN PAR layout: the
+    ''' station's name, then LATT and LONG, then ELEVATION in feet, then rows of twelve monthly
+    ''' values after an 8-character label. A month's wet days are its days times
+    ''' P(W/D) / (1 - P(W/W) + P(W/D)), its precipitation MEAN P (of a wet day) times its wet days.
+    ''' A station picked by state stands for the outlet. The PRISM grid is built for the outlet,
+    ''' then CliStation shows.
+    ''' </summary>
+    Public Sub PopulateCliForm()
+
+        On Error GoTo ErrorHandlerSub
+
+        Dim Lines() As String = IO.File.ReadAllLines(CliFileName)
+        Dim Values() As String
+        Dim MeanP(12), MaxT(12), MinT(12) As Double
+        Dim Count As Integer
+        Dim WetDays, AnnualWetDays, AnnualPrecip As Double
+        Dim Lat As Double = ParValue(Lines(1), "LATT")
+        Dim Lon As Double = ParValue(Lines(1), "LONG")
+        Dim Elev As String = CStr(ParValue(Lines(2), "ELEVATION"))
+
+        For Each Line As String In Lines
+            SplitString(Values, Mid(Line, 9))
+            For Count = 1 To 12
+                Select Case Trim(Left(Line, 8))
+                    Case "MEAN P"
+                        MeanP(Count) = Val(Values(Count - 1))
+                    Case "P(W/W)"
+                        PWW(Count) = Val(Values(Count - 1))
+                    Case "P(W/D)"
+                        PWD(Count) = Val(Values(Count - 1))
+                    Case "TMAX AV"
+                        MaxT(Count) = Val(Values(Count - 1))
+                    Case "TMIN AV"
+                        MinT(Count) = Val(Values(Count - 1))
+                End Select
+            Next
+        Next
+
+        For Count = 1 To 12
+            WetDays = DaysInMonth(Count - 1) * PWD(Count) / (1 - PWW(Count) + PWD(Count))
+            AnnualWetDays += WetDays
+            AnnualPrecip += MeanP(Count) * WetDays
+            MeanPrecip(Count - 1) = FormatNumber(MeanP(Count) * WetDays, 2)
+            SetStationText("lblNumWetD", "txtPWetDays", Count, FormatNumber(WetDays, 2))
+            SetStationText("lblMeanP", "txtPPrec", Count, MeanPrecip(Count - 1))
+            SetStationText("lblMeanMaxT", "txtPMaxT", Count, FormatNumber(MaxT(Count), 2))
+            SetStationText("lblMeanMinT", "txtPMinT", Count, FormatNumber(MinT(Count), 2))
+        Next
+        MeanPrecip(12) = FormatNumber(AnnualPrecip, 2)
+        CliStation.lblAnnualWetD.Text = FormatNumber(AnnualWetDays, 2)
+        CliStation.cmdChgAnnNumWDs.Text = CliStation.lblAnnualWetD.Text
+        CliStation.lblAnnualMeanPrec.Text = MeanPrecip(12)
+        CliStation.cmdChgAnnMeanP.Text = MeanPrecip(12)
+
+        CliStation.lblOCliFile.Text = Trim(Lines(0))
+        CliStation.lblOLat.Text = FormatNumber(Lat, 2)
+        CliStation.lblOLong.Text = Replace(FormatNumber(Lon, 2), "-", "")
+        CliStation.lblMLat.Text = CliStation.lblOLat.Text
+        CliStation.lblMLong.Text = CliStation.lblOLong.Text
+        CliStation.lblOElev.Text = Elev
+        CliStation.lblMElev.Text = Elev
+        CliStation.lblPrevElev.Text = Elev
+
+        If OutletLat = "-1" Then
+            OutletLat = CStr(Lat)
+            OutletLong = CStr(Lon)
+        End If
+
+        PopulatePrismGrid(MeanPrecip)
+        CliStation.Show()
+
+        Exit Sub
+
+ErrorHandlerSub:
+        MsgBox("An Internal Error has occurred. Try PRISM again; " _
+               + "if another error occured, please contact developers. ECPopCliForm", MsgBoxStyle.Critical, "Error")
+        ExitPrism()
+    End Sub
+
+    ' Days of each month, January first.
+    Public ReadOnly DaysInMonth() As Integer = {31, 28, 31, 30, 31, 30, 31, 31, 30, 31, 30, 31}
+
+    ' Sets a month's original label and modifiable box on CliStation, e.g. lblMeanP3 and txtPPrec3.
+    Private Sub SetStationText(ByVal LabelName As String, ByVal BoxName As String, ByVal Month As Integer, ByVal Value As String)
+        CliStation.Controls.Find(LabelName & Month, True)(0).Text = Value
+        CliStation.Controls.Find(BoxName & Month, True)(0).Text = Value
+    End Sub
+
+    ''' <summary>
+    ''' The number after "Name ... =" in a PAR file's line: " LATT=  46.73 LONG=-117.18" gives 46.73
+    ''' for LATT and -117.18 for LONG.
+    ''' </summary>
+    Public Function ParValue(ByVal Line As String, ByVal Name As String) As Double
+        Return Val(Mid(Line, InStr(InStr(Line, Name), Line, "=") + 1))
+    End Function
+
+    ''' <summary>
+    ''' The line with the number after "Name ... =" replaced by Value, right-aligned in the old
+    ''' number's field (its leading spaces and digits).
+    ''' </summary>
+    Public Function SetParValue(ByVal Line As String, ByVal Name As String, ByVal Value As String) As String
+        Dim Start As Integer = InStr(InStr(Line, Name), Line, "=") + 1
+        Dim Finish As Integer = Start
+        Do While Finish <= Len(Line) AndAlso Mid(Line, Finish, 1) = " "
+            Finish += 1
+        Loop
+        Do While Finish <= Len(Line) AndAlso Mid(Line, Finish, 1) <> " "
+            Finish += 1
+        Loop
+        Return Left(Line, Start - 1) & Value.PadLeft(Finish - Start) & Mid(Line, Finish)
+    End Function
+
+    ''' <summary>
+    ''' Ends the program as the Exit buttons do, with NotDone.txt removed from the project.
+    ''' </summary>
+    Public Sub ExitPrism()
+        On Error Resume Next
+        IO.File.Delete(ProjectDir & "NotDone.txt")
         End
     End Sub
 
