@@ -146,6 +146,8 @@ ECHelpStaCli:
         ' open.
         Me.Hide() 'user will not be able to see this form.
         PrismGrid.ShowDialog()
+        ' Mono leaves this form disabled after the dialog, which is hidden rather than closed.
+        Me.Enabled = True
 
         Exit Sub
 ECGoPrism:
