@@ -56,9 +56,7 @@ Public Class GWTaskManagerTests
 
     <Fact>
     Public Sub SubCatchmentThenVBFlowLabelsEveryChannelCell()
-        Dim d As String = Example("workdir")
-        CreateNetwork(d, "5", "100")
-        WaitGone(d & "NotDone.txt")
+        Dim d As String = New NetworkFolder().Dir
         File.WriteAllText(d & "utmzone.txt", "16")
         File.WriteAllText(d & "NotDone.txt", "")
         CreateSubCatch(d, X(20), Y(30))

@@ -5,11 +5,9 @@ Imports GWTaskManager.GWTaskManager
 ' A sub-catchment of the example folder after AcceptWatershed's model run. The batch's relaunch of
 ' GWTaskmanager.exe is left out (no copy of it here); the tests run the second stage themselves.
 Public Class ModelFolder
-    Public ReadOnly Dir As String = Example("workdir")
+    Inherits NetworkFolder
     Public Sub New()
         File.Delete(Dir & "GWTaskmanager.exe")
-        CreateNetwork(Dir, "5", "100")
-        WaitGone(Dir & "NotDone.txt")
         File.WriteAllText(Dir & "utmzone.txt", "16")
         CreateSubCatch(Dir, "500615", "4500285")
         AcceptWatershed(Dir, "Onsite1p_thy", "Offsite1_0thy", False)
