@@ -3,7 +3,6 @@
 # flooding from the edge; everything written is derived from the working folder's own files.
 import heapq
 import itertools
-import math
 import os
 
 
