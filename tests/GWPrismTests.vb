@@ -18,9 +18,10 @@ Public Class GWPrismTests
     ' Run by AcceptWritesTheModifiedClimate in a process of its own, since Accept ends the program:
     ' "accept INSTALL" takes the closest station, modifies January and the location, and accepts.
     Public Shared Sub Main(args() As String)
-        Start("46.74", "-117.20")
         GeoWEPPDir = args(1)
         ProjectDir = args(1) & "Projects/Valley/"
+        OutletLat = "46.74"
+        OutletLong = "-117.20"
         GettingClimateFile()
         PopulateCliForm()
         CliStation.txtPMaxT1.Text = "40.00"

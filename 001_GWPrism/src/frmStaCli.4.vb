@@ -223,8 +223,7 @@ ErrorHandlerSub:
         Next
         IO.File.WriteAllLines(ProjectDir & Trim(txtMCliFile.Text) & ".par", Lines)
 
-        IO.File.Delete(ProjectDir & "NotDone.txt")
-        End
+        ExitPrism()
 
         Exit Sub
 
