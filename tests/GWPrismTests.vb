@@ -39,14 +39,19 @@ Public Class GWPrismTests
     Public Sub PopulateCliFormFillsTheStationsMonthsAndTotals()
         Dim install = Start("-1", "-1")
         CliFileName = install & "PRISM_Files/Prism_Par/wa451504.PAR"
+        ' Values of 100 or more and of -10 or less touch their neighbours in the fixed columns.
+        Dim par = File.ReadAllLines(CliFileName)
+        par(8) = par(8).Substring(0, 38) & "102.50105.90" & par(8).Substring(50)
+        par(9) = " TMIN AV-12.30-10.50" & par(9).Substring(20)
+        File.WriteAllLines(CliFileName, par)
         PopulateCliForm()
         ' January: P(W/D) 0.35, P(W/W) 0.70, MEAN P 0.26 (this station's), 31 days.
         Dim wet As Double = 31 * 0.35 / (1 - 0.7 + 0.35)
         Assert.Equal(FormatNumber(wet, 2), CliStation.lblNumWetD1.Text)
         Assert.Equal(CliStation.lblNumWetD1.Text, CliStation.txtPWetDays1.Text)
         Assert.Equal(FormatNumber(0.26 * wet, 2), CliStation.lblMeanP1.Text)
-        Assert.Equal("36.13", CliStation.lblMeanMaxT1.Text)
-        Assert.Equal("18.14", CliStation.txtPMinT1.Text)
+        Assert.Equal({"36.13", "102.50", "105.90", "77.19"}, {CliStation.lblMeanMaxT1.Text, CliStation.lblMeanMaxT6.Text, CliStation.txtPMaxT7.Text, CliStation.lblMeanMaxT8.Text})
+        Assert.Equal({"-12.30", "-10.50", "28.14"}, {CliStation.txtPMinT1.Text, CliStation.lblMeanMinT2.Text, CliStation.lblMeanMinT3.Text})
         Dim months = Enumerable.Range(1, 12).Select(Function(m) CDbl(CliStation.Controls.Find("lblNumWetD" & m, True)(0).Text)).Sum()
         Assert.Equal(months, CDbl(CliStation.cmdChgAnnNumWDs.Text), 1)
         Assert.Equal(CliStation.lblAnnualMeanPrec.Text, CliStation.cmdChgAnnMeanP.Text)
@@ -67,6 +72,11 @@ Public Class GWPrismTests
         OutletLong = "-117.4"
         GettingClimateFile()
         Assert.EndsWith("wa451504.PAR", CliFileName)
+        ' POMEROY is nearer on the ground than PULLMAN 2 NW, though not in raw degrees.
+        OutletLat = "46.30"
+        OutletLong = "-117.17"
+        GettingClimateFile()
+        Assert.EndsWith("wa456610.PAR", CliFileName)
     End Sub
 
     <Fact>
@@ -132,9 +142,6 @@ Public Class GWPrismTests
     <Fact>
     Public Sub LineAndCoordinateRules()
         Assert.Equal({12D, 345D, 6.5D}, GetDecValues("  12          345 6.5 "))
-        Dim parts() As String = Nothing
-        SplitString(parts, " 0.26  0.24      0.21 ")
-        Assert.Equal({"0.26", "0.24", "0.21"}, parts)
         Assert.Equal({"05.10", "45.123", "096.50", "-96.50"}, {LatitudeString("5.1"), LatitudeString("45.123"), LongtitudeString("96.5"), LongtitudeString("-96.5")})
     End Sub
 

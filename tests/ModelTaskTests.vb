@@ -36,11 +36,13 @@ Public Class ModelTaskTests
         Assert.Equal({Dir, "AcceptWatershed2", "Onsite1p_thy", "Offsite1_0thy", "False"}, File.ReadAllLines(Dir & "task.txt"))
         File.WriteAllText(Dir & "NotDone.txt", "")
         Directory.SetCurrentDirectory(Dir)
-        Using answers As New Dialogs("", "", "", "", "Offsite1_b")
+        Using answers As New Dialogs("", "Taken", "", "", "Offsite1_b")
+            Directory.CreateDirectory(Dir & "Taken")
             Directory.CreateDirectory(Dir & "Offsite1_0thy")
             Main()
             Assert.EndsWith("[Onsite1p_thy]", answers.Seen(1))
-            Assert.Contains("File exists", answers.Seen(3))
+            Assert.Contains("File exists. Please specify a different name for the Onsite", answers.Seen(2))
+            Assert.Contains("File exists. Please specify a different name for the Offsite", answers.Seen(4))
         End Using
         Dim names = File.ReadAllLines(Dir & "gridnames.txt")
         Assert.Equal({Dir & "Onsite1p_thy", Dir & "Offsite1_b"}, {names(1), names(3)})
@@ -77,6 +79,8 @@ Public Class ModelTaskTests
         prj = File.ReadAllLines(wepp & "Data/Projects/geowepp.prj")
         Assert.Equal(File.ReadAllLines(Dir & "chan_" & chan & ".prj"), prj)
         Assert.Equal("   File = chan_" & chan & ".slp", prj(12))
+        ' The channel's soil and management from weppshed.txt, as cmd2.txt named them.
+        Assert.Equal({"      File = ""KEITH.sol""", "      File = ""grass.rot"""}, {prj(21), prj(28)})
         Assert.Equal("Length = " & CSng(File.ReadAllLines(Dir & "chan_" & chan & ".slp")(3).Split(" "c)(1)), prj(10))
     End Sub
 

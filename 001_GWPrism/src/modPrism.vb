@@ -550,7 +550,8 @@ ErrorHandlerSub:
 
     ''' <summary>
     ''' Sets CliFileName to the station parameter file in Prism_Files\Prism_Par nearest the outlet,
-    ''' by the LATT and LONG on each file's second line.
+    ''' on the ground, by the LATT and LONG on each file's second line: a degree of longitude counts
+    ''' as the cosine of the latitude times a degree of latitude.
     ''' </summary>
     Public Sub GettingClimateFile()
 
@@ -562,7 +563,7 @@ ErrorHandlerSub:
 
         For Each ParFile As String In IO.Directory.GetFiles(GeoWEPPDir & "Prism_Files\Prism_Par")
             Location = IO.File.ReadAllLines(ParFile)(1)
-            Distance = (ParValue(Location, "LATT") - CDbl(OutletLat)) ^ 2 + (ParValue(Location, "LONG") - CDbl(OutletLong)) ^ 2
+            Distance = (ParValue(Location, "LATT") - CDbl(OutletLat)) ^ 2 + ((ParValue(Location, "LONG") - CDbl(OutletLong)) * Math.Cos(CDbl(OutletLat) * Math.PI / 180)) ^ 2
             If Distance < Nearest Then
                 Nearest = Distance
                 CliFileName = ParFile
@@ -590,7 +591,7 @@ ErrorHandlerSub:
         On Error GoTo ErrorHandlerSub
 
         Dim Lines() As String = IO.File.ReadAllLines(CliFileName)
-        Dim Values() As String
+        Dim Value As Double
         Dim MeanP(12), MaxT(12), MinT(12) As Double
         Dim Count As Integer
         Dim WetDays, AnnualWetDays, AnnualPrecip As Double
@@ -598,20 +599,21 @@ ErrorHandlerSub:
         Dim Lon As Double = ParValue(Lines(1), "LONG")
         Dim Elev As String = CStr(ParValue(Lines(2), "ELEVATION"))
 
+        ' Each month's value stands in its own 6-character column after the 8-character label.
         For Each Line As String In Lines
-            SplitString(Values, Mid(Line, 9))
             For Count = 1 To 12
+                Value = Val(Mid(Line, 3 + Count * 6, 6))
                 Select Case Trim(Left(Line, 8))
                     Case "MEAN P"
-                        MeanP(Count) = Val(Values(Count - 1))
+                        MeanP(Count) = Value
                     Case "P(W/W)"
-                        PWW(Count) = Val(Values(Count - 1))
+                        PWW(Count) = Value
                     Case "P(W/D)"
-                        PWD(Count) = Val(Values(Count - 1))
+                        PWD(Count) = Value
                     Case "TMAX AV"
-                        MaxT(Count) = Val(Values(Count - 1))
+                        MaxT(Count) = Value
                     Case "TMIN AV"
-                        MinT(Count) = Val(Values(Count - 1))
+                        MinT(Count) = Value
                 End Select
             Next
         Next

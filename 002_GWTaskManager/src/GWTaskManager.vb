@@ -927,8 +927,8 @@ NTValERR:
                 If FolderExists(AbsFFolder) = True Then AbsFFolder = WorkingDir & "AbsSL_" & Replace(result, "h", "m")
                 Dim SourceFile As String = WorkingDir & "weppfloss.asc"
                 start = True
+                Prompt = "Please specify a name for the Onsite Assessment.  No Spaces or commas."
                 While start = True
-                    Prompt = "Please specify a name for the Onsite Assessment.  No Spaces or commas."
                     Descrip = "Onsite Assessment Name"
                     Name = Onsite
                     strname1 = InputBox(Prompt, Descrip, Name, -1, -1)
