@@ -9,6 +9,62 @@ Public Class ArcGeoWEPPTests
     End Function
 
     <Fact>
+    Public Sub TheFirstStartAsksForTheFoldersAndWritesThem()
+        Dim d As String = NewFolder()
+        Directory.SetCurrentDirectory(d)
+        Dim start = GetType(ArcGeoWEPP.My.MyApplication).GetMethod("MyApplication_Startup", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim app As New ArcGeoWEPP.My.MyApplication
+        Using answers As New Dialogs("", "/opt/arcgis", "/opt/wepp")
+            start.Invoke(app, {Nothing, Nothing})
+            Assert.Equal(3, answers.Seen.Count)
+        End Using
+        Assert.Equal({"Below is the GeoWEPP Directory", CurDir(), "", "Below is the WEPP Directory", "/opt/wepp\", "", "Below is the Working Directory", "None", "", "Below is the ArcGIS Directory", "/opt/arcgis\", ""}, File.ReadAllLines(d & "GeoWEPPDirInfo.txt"))
+        ' Once the file is there, nothing is asked.
+        Using answers As New Dialogs()
+            start.Invoke(app, {Nothing, Nothing})
+            Assert.Empty(answers.Seen)
+        End Using
+    End Sub
+
+    ' Parts Child runs in the install folder: a project loaded through the file dialog, and the
+    ' examples listed and Other opened.
+    Public Shared Sub LoadProject()
+        Dim w As New Wizard
+        w.Show()
+        Using New Dialogs(CurDir() & "/Examples/Valley/ArcGeoWEPP.mxd")
+            w.cmdLdProj.PerformClick()
+        End Using
+    End Sub
+
+    Public Shared Sub OpenExample()
+        Dim w As New Wizard
+        w.Show()
+        w.cmdExamples.PerformClick()
+        Dim list = Application.OpenForms.OfType(Of Examples)().Single().lstExamples
+        Console.WriteLine("listed: " & String.Join(" ", list.Items.Cast(Of String)().OrderBy(Function(s) s)))
+        list.SelectedItem = "Other"
+        Application.OpenForms.OfType(Of Examples)().Single().cmdOpen.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub LoadAnExistingProjectRunsItsBatch()
+        Dim install As String = Example("install")
+        Assert.Contains("arcmap: opened map document " & install & "Examples/Valley/ArcGeoWEPP.mxd", Child("ArcGeoWEPPTests", "LoadProject", install))
+    End Sub
+
+    <Fact>
+    Public Sub ExamplesListsTheProjectsAndOpensTheChosenOne()
+        Dim install As String = Example("install")
+        Directory.CreateDirectory(install & "Examples/Other")
+        File.Copy(install & "Examples/Valley/ArcGeoWEPP.mxd", install & "Examples/Other/ArcGeoWEPP.mxd")
+        File.WriteAllLines(install & "Examples/Other/RunGeoWEPP.bat", {"""" & install & "Examples\Other\ArcGeoWEPP.mxd"""})
+        Dim output = Child("ArcGeoWEPPTests", "OpenExample", install)
+        Assert.Contains("listed: Other Valley" & vbLf, output)
+        Assert.Contains("arcmap: opened map document " & install & "Examples/Other/ArcGeoWEPP.mxd", output)
+        Assert.DoesNotContain("Valley/ArcGeoWEPP.mxd", output)
+    End Sub
+
+    <Fact>
     Public Sub CreateTMPDEM1DATMarksHolesAndLowersTheEdgeOfTheValidArea()
         Dim d As String = NewFolder()
         File.WriteAllText(d & "dem.asc", Grid({"-9999 -9999 -9999 -9999 -9999", "-9999 50 40 45 -9999", "-9999 48 0.5 44 -9999", "-9999 47 30 46 -9999", "-9999 49 35 42 -9999", "-9999 -9999 -9999 -9999 -9999"}))

@@ -1,8 +1,8 @@
 Imports System.Windows.Forms
 
-' Answers the program's message and input boxes while a call runs: each answer in turn, "" to take
-' an input box's offered text, else the text to type or the button to press. The texts the boxes
-' showed are kept in Seen.
+' Answers the program's message, input and file boxes while a call runs: each answer in turn, ""
+' to take a box's offered text, else the text to type or the button to press. The texts the boxes
+' showed are kept in Seen and written out.
 Public Class Dialogs
     Implements IDisposable
 
@@ -21,8 +21,10 @@ Public Class Dialogs
             Dim controls = All(f).ToList()
             ' Mono draws a message box's text itself and keeps it in a field of its own.
             Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            Dim box = controls.OfType(Of TextBox)().FirstOrDefault()
+            ' An input box's text box, or a file dialog's file name box.
+            Dim box = controls.FirstOrDefault(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)
             Seen.Add(If(text IsNot Nothing, CStr(text.GetValue(f)), String.Join(" ", controls.OfType(Of Label)().Select(Function(l) l.Text)) & If(box IsNot Nothing, " [" & box.Text & "]", "")))
+            Console.WriteLine(Seen.Last())
             Dim reply As String = If(Answers.Count > 0, Answers.Dequeue(), "")
             If box IsNot Nothing AndAlso reply <> "" Then box.Text = reply
             Dim button = controls.OfType(Of Button)().FirstOrDefault(Function(b) b.Text.Replace("&", "") = reply)

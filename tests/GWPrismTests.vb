@@ -5,21 +5,22 @@ Imports GWPrism.modPrism
 
 Public Class GWPrismTests
 
-    ' The example install and project, with the start's folders and an outlet near the stations.
+    ' The example install and project, with the start's folders, an outlet and the selector shown.
     Private Shared Function Start(lat As String, lon As String) As String
         Dim install As String = Example("prism")
         GeoWEPPDir = install
         ProjectDir = install & "Projects/Valley/"
         OutletLat = lat
         OutletLong = lon
+        CliSelector.Show()
         Return install
     End Function
 
-    ' Run by AcceptWritesTheModifiedClimate in a process of its own, since Accept ends the program:
-    ' "accept INSTALL" takes the closest station, modifies January and the location, and accepts.
-    Public Shared Sub Main(args() As String)
-        GeoWEPPDir = args(1)
-        ProjectDir = args(1) & "Projects/Valley/"
+    ' AcceptWritesTheModifiedClimate's part in the install folder (Accept ends the program): takes
+    ' the closest station, modifies January and the location, and accepts.
+    Public Shared Sub Accept()
+        GeoWEPPDir = CurDir() & "/"
+        ProjectDir = GeoWEPPDir & "Projects/Valley/"
         OutletLat = "46.74"
         OutletLong = "-117.20"
         GettingClimateFile()
@@ -58,9 +59,31 @@ Public Class GWPrismTests
         Assert.Equal(MeanPrecip(12), CliStation.lblAnnualMeanPrec.Text)
         Assert.Equal({"46.89", "117.38", "1955"}, {CliStation.lblOLat.Text, CliStation.lblOLong.Text, CliStation.lblMElev.Text})
         Assert.Equal("COLFAX 1 NW WA                           451504 0", CliStation.lblOCliFile.Text)
-        ' A station picked by state stands for the outlet.
-        Assert.Equal({"46.89", "-117.38"}, {OutletLat, OutletLong})
         Assert.Equal(MeanPrecip(0), PrismGrid.lblSMP1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AStationPickedByStateStandsForTheOutlet()
+        Start("46.74", "-117.20")
+        CliSelector.cbxSt_Name.SelectedItem = "Washington - wa"
+        Assert.Equal({"PULLMAN 2 NW - 456789", "COLFAX 1 NW - 451504", "POMEROY - 456610"}, CliSelector.cbxStaList.Items.Cast(Of String)().ToArray())
+        CliSelector.cbxStaList.SelectedItem = "COLFAX 1 NW - 451504"
+        CliSelector.cmdUseNewSta.PerformClick()
+        Assert.Equal("COLFAX 1 NW WA                           451504 0", CliStation.lblOCliFile.Text)
+        Assert.Equal({"46.89", "-117.38"}, {OutletLat, OutletLong})
+    End Sub
+
+    <Fact>
+    Public Sub YourOwnParFileIsCopiedIntoTheProjectAndUsed()
+        Dim install = Start("46.74", "-117.20")
+        Dim own As String = install & "own.par"
+        File.Copy(install & "PRISM_Files/Prism_Par/wa456610.PAR", own)
+        Using New Dialogs(own)
+            CliSelector.cmdBrowse.PerformClick()
+        End Using
+        CliSelector.cmdUseOwnFile.PerformClick()
+        Assert.Equal(File.ReadAllText(own), File.ReadAllText(ProjectDir & "OriginalProject.par"))
+        Assert.Equal({"POMEROY WA                               456610 0", "36.45"}, {CliStation.lblOCliFile.Text, CliStation.lblMeanMaxT1.Text})
     End Sub
 
     <Fact>
@@ -82,8 +105,7 @@ Public Class GWPrismTests
     <Fact>
     Public Sub AcceptWritesTheModifiedClimate()
         Dim install As String = Example("prism")
-        Dim child = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppContext.BaseDirectory, "Tests.exe") & """ accept " & install) With {.UseShellExecute = False})
-        Assert.True(child.WaitForExit(60000))
+        Child("GWPrismTests", "Accept", install)
         Dim project As String = install & "Projects/Valley/"
         Dim station = File.ReadAllLines(install & "PRISM_Files/Prism_Par/wa456789.PAR")
         Dim written = File.ReadAllLines(project & "modified.par")

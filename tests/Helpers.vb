@@ -20,6 +20,26 @@ Module Helpers
         Return dir
     End Function
 
+    ' Runs in a process of its own a part of a test that ends the program (with End), or whose
+    ' started programs' output is to be seen: Tests.exe calls the Shared Sub Part of the class
+    ' Tests.Owner in the folder Dir, handing it the answers if it takes them. Returns what it and
+    ' the programs it started wrote.
+    Function Child(owner As String, part As String, dir As String, ParamArray answers() As String) As String
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(AppContext.BaseDirectory, "Tests.exe") & """ " & owner & " " & part & " " & String.Join(" ", answers)) With {.UseShellExecute = False, .WorkingDirectory = dir, .RedirectStandardOutput = True}
+        Using p = Process.Start(info)
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            If Not p.WaitForExit(60000) Then p.Kill()
+            Xunit.Assert.True(output.Wait(60000), owner & "." & part & " did not end")
+            Return output.Result
+        End Using
+    End Function
+
+    ' Tests.exe Owner Part Answers: the child's side of Child.
+    Sub Main(args() As String)
+        Dim run = Type.GetType("Tests." & args(0)).GetMethod(args(1))
+        run.Invoke(Nothing, If(run.GetParameters().Any(), New Object() {args.Skip(2).ToArray()}, Nothing))
+    End Sub
+
     ' Waits until a batch has removed its marker file.
     Sub WaitGone(file As String)
         Dim until As Date = Date.Now.AddSeconds(60)

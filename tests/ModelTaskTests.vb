@@ -6,13 +6,21 @@ Imports GWTaskManager.GWTaskManager
 ' GWTaskmanager.exe is left out (no copy of it here); the tests run the second stage themselves.
 Public Class ModelFolder
     Inherits NetworkFolder
+    ' The task.txt AcceptWatershed left for the second stage.
+    Public ReadOnly SecondStage As String()
     Public Sub New()
         File.Delete(Dir & "GWTaskmanager.exe")
         File.WriteAllText(Dir & "utmzone.txt", "16")
         CreateSubCatch(Dir, "500615", "4500285")
         AcceptWatershed(Dir, "Onsite1p_thy", "Offsite1_0thy", False)
+        SecondStage = File.ReadAllLines(Dir & "task.txt")
+        WaitForModel(Dir)
+    End Sub
+
+    ' Waits until the model batch has written absFLoss.asc and ended.
+    Public Shared Sub WaitForModel(dir As String)
         Dim until As Date = Date.Now.AddSeconds(60)
-        Do Until File.Exists(Dir & "absFLoss.asc") AndAlso Not Process.GetProcesses().Any(Function(p) p.ProcessName.StartsWith("python"))
+        Do Until File.Exists(dir & "absFLoss.asc") AndAlso Not Process.GetProcesses().Any(Function(p) p.ProcessName.StartsWith("python"))
             Threading.Thread.Sleep(200)
             If Date.Now > until Then Exit Do
         Loop
@@ -23,9 +31,32 @@ Public Class ModelTaskTests
     Implements IClassFixture(Of ModelFolder)
 
     Private ReadOnly Dir As String
+    Private ReadOnly SecondStage As String()
 
     Public Sub New(folder As ModelFolder)
         Dir = folder.Dir
+        SecondStage = folder.SecondStage
+    End Sub
+
+    ' Writes task.txt and NotDone.txt in the working folder and makes it the current one.
+    Private Sub Task(ParamArray lines() As String)
+        File.WriteAllLines(Dir & "task.txt", {Dir}.Concat(lines))
+        File.WriteAllText(Dir & "NotDone.txt", "")
+        Directory.SetCurrentDirectory(Dir)
+    End Sub
+
+    ' A loss grid of the working folder classed against T by ConvertToTValue.
+    Private Function Classed(grid As String, t As Single, english As String) As String()
+        Dim d As String = NewFolder()
+        ConvertToTValue(d & "classed.asc", Dir & grid, t, english)
+        Return File.ReadAllLines(d & "classed.asc")
+    End Function
+
+    ' The part Child runs in the working folder: the task in task.txt, its boxes answered in turn.
+    Public Shared Sub RunTask(answers() As String)
+        Using New Dialogs(answers)
+            GWTaskManager.GWTaskManager.Main()
+        End Using
     End Sub
 
     <Fact>
@@ -33,13 +64,12 @@ Public Class ModelTaskTests
         Dim bat = File.ReadAllLines(Dir & "runwepp.bat")
         Assert.Equal(Dir & "climport.exe *.cli 0 1", bat(1))
         Assert.Equal(Dir & "\GWTaskmanager.exe", bat(bat.Length - 3))
-        Assert.Equal({Dir, "AcceptWatershed2", "Onsite1p_thy", "Offsite1_0thy", "False"}, File.ReadAllLines(Dir & "task.txt"))
-        File.WriteAllText(Dir & "NotDone.txt", "")
-        Directory.SetCurrentDirectory(Dir)
+        Assert.Equal({Dir, "AcceptWatershed2", "Onsite1p_thy", "Offsite1_0thy", "False"}, SecondStage)
+        Task(SecondStage.Skip(1).ToArray())
         Using answers As New Dialogs("", "Taken", "", "", "Offsite1_b")
             Directory.CreateDirectory(Dir & "Taken")
             Directory.CreateDirectory(Dir & "Offsite1_0thy")
-            Main()
+            GWTaskManager.GWTaskManager.Main()
             Assert.EndsWith("[Onsite1p_thy]", answers.Seen(1))
             Assert.Contains("File exists. Please specify a different name for the Onsite", answers.Seen(2))
             Assert.Contains("File exists. Please specify a different name for the Offsite", answers.Seen(4))
@@ -82,6 +112,59 @@ Public Class ModelTaskTests
         ' The channel's soil and management from weppshed.txt, as cmd2.txt named them.
         Assert.Equal({"      File = ""KEITH.sol""", "      File = ""grass.rot"""}, {prj(21), prj(28)})
         Assert.Equal("Length = " & CSng(File.ReadAllLines(Dir & "chan_" & chan & ".slp")(3).Split(" "c)(1)), prj(10))
+    End Sub
+
+    <Fact>
+    Public Sub RerunWEPPRunsTheModelWithoutClimportAndClassesByTheNewTValue()
+        File.WriteAllLines(Dir & "newtvalue.txt", {"2.5", "False"})
+        File.Delete(Dir & "absFLoss.asc")
+        Task("RerunWEPP")
+        GWTaskManager.GWTaskManager.Main()
+        Assert.DoesNotContain(File.ReadAllLines(Dir & "runwepp.bat"), Function(l) l.Contains("climport"))
+        ModelFolder.WaitForModel(Dir)
+        Using answers As New Dialogs()
+            GWTaskManager.GWTaskManager.Main()
+            Assert.EndsWith("[Onsite2_5thy]", answers.Seen(1))
+        End Using
+        Assert.Equal(Classed("flowpath.arc", 2.5, "False"), File.ReadAllLines(Dir & "weppfloss.asc"))
+        Assert.Equal(Classed("watershed.arc", 2.5, "False"), File.ReadAllLines(Dir & "wepploss.asc"))
+    End Sub
+
+    <Fact>
+    Public Sub NewTValueClassesTheGridsAgainstTheNewTValue()
+        Task("NewTValue", "0.5", "True")
+        Using New Dialogs()
+            GWTaskManager.GWTaskManager.Main()
+        End Using
+        Assert.Equal(Classed("flowpath.arc", 0.5, "True"), File.ReadAllLines(Dir & "weppfloss.asc"))
+        Assert.Equal(Classed("wepploss.arc", 0.5, "True"), File.ReadAllLines(Dir & "wepploss.asc"))
+        Assert.Equal({Dir & "Onsite0_5thy", Dir & "Offsite0_5thy"}, File.ReadAllLines(Dir & "gridnames.txt"))
+        Assert.False(File.Exists(Dir & "NotDone.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub HillParaRunsTopwepp4ForTheChangeAskedOnly()
+        Dim hill As String = CheckCellData(Dir, "500165", "4500885")
+        Task("HillPara", "500165", "4500885", Dir & "wepp/")
+        Dim output = Child("ModelTaskTests", "RunTask", Dir, "Yes", "No")
+        Assert.Contains("The current Land Management on Hill " & hill & " is grass.rot.", output)
+        Assert.Contains("topwepp4: *.rot " & hill & " 1", output)
+        Assert.DoesNotContain("*.sol", output)
+        Assert.False(File.Exists(Dir & "NotDone.txt") Or File.Exists(Dir & "HillPara.bat"))
+    End Sub
+
+    <Fact>
+    Public Sub HillInfoTellsAHillsNumbersAndFilesAndRefusesAChannel()
+        Dim hill As String = CheckCellData(Dir, "500165", "4500885")
+        Dim wepp = File.ReadAllLines(Dir & "topaz2wepp.txt").Select(Function(l) l.Split({"   "}, StringSplitOptions.None)).First(Function(f) f(0) = hill)(1)
+        Task("HillInfo", "500165", "4500885")
+        Using answers As New Dialogs()
+            GWTaskManager.GWTaskManager.Main()
+            Assert.Equal("Topaz Hill Number: " & hill & vbCrLf & "WEPP Hill Number: " & wepp & vbCrLf & "Climate:  example.cli" & vbCrLf & "Land Management: grass.rot" & vbCrLf & "Soil: KEITH.sol", answers.Seen.Single())
+        End Using
+        Task("HillInfo", "500615", "4500285")
+        Assert.Contains("This is a Channel Cell. Please Select a Hill.", Child("ModelTaskTests", "RunTask", Dir))
+        Assert.False(File.Exists(Dir & "NotDone.txt"))
     End Sub
 
     <Fact>
