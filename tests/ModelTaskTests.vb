@@ -52,6 +52,11 @@ Public Class ModelTaskTests
         Return File.ReadAllLines(d & "classed.asc")
     End Function
 
+    ' The rows of topaz2wepp.txt, hills then channels: TOPAZ number, WEPP number, area.
+    Private Function ModelNumbers() As List(Of String())
+        Return File.ReadAllLines(Dir & "topaz2wepp.txt").Skip(1).Where(Function(l) Not l.StartsWith("#")).Select(Function(l) l.Split({"   "}, StringSplitOptions.None)).ToList()
+    End Function
+
     ' The part Child runs in the working folder: the task in task.txt, its boxes answered in turn.
     Public Shared Sub RunTask(answers() As String)
         Using New Dialogs(answers)
@@ -80,7 +85,7 @@ Public Class ModelTaskTests
         Assert.Equal(File.ReadAllText(Dir & "summary.txt"), File.ReadAllText(Dir & "Reports/Onsite1p_thy_summary.txt"))
         Assert.True(File.Exists(Dir & "Reports/Offsite1_b_return_periods.txt") And File.Exists(Dir & "Reports/Offsite1_b_events.txt"))
         Dim report = File.ReadAllLines(Dir & "Reports/Offsite1_b_summary.txt")
-        Dim model = File.ReadAllLines(Dir & "topaz2wepp.txt").Skip(1).Where(Function(l) Not l.StartsWith("#")).Select(Function(l) l.Split({"   "}, StringSplitOptions.None)).ToList()
+        Dim model = ModelNumbers()
         Dim hill = model.First(Function(f) CInt(f(0)) Mod 10 <> 4)
         Dim chan = model.Last()
         Assert.Contains(report, Function(l) l.StartsWith("Hill " & hill(1) & " (" & hill(0) & ") "))
@@ -156,7 +161,7 @@ Public Class ModelTaskTests
     <Fact>
     Public Sub HillInfoTellsAHillsNumbersAndFilesAndRefusesAChannel()
         Dim hill As String = CheckCellData(Dir, "500165", "4500885")
-        Dim wepp = File.ReadAllLines(Dir & "topaz2wepp.txt").Select(Function(l) l.Split({"   "}, StringSplitOptions.None)).First(Function(f) f(0) = hill)(1)
+        Dim wepp = ModelNumbers().First(Function(f) f(0) = hill)(1)
         Task("HillInfo", "500165", "4500885")
         Using answers As New Dialogs()
             GWTaskManager.GWTaskManager.Main()
