@@ -73,17 +73,28 @@ Public Class GWPrismTests
         Assert.Equal({"46.89", "-117.38"}, {OutletLat, OutletLong})
     End Sub
 
-    <Fact>
-    Public Sub YourOwnParFileIsCopiedIntoTheProjectAndUsed()
-        Dim install = Start("46.74", "-117.20")
-        Dim own As String = install & "own.par"
-        File.Copy(install & "PRISM_Files/Prism_Par/wa456610.PAR", own)
-        Using New Dialogs(own)
+    ' YourOwnParFileIsCopiedIntoTheProjectAndUsed's part in the install folder (it shows a file
+    ' dialog): own.par picked and used.
+    Public Shared Sub OwnPar()
+        GeoWEPPDir = CurDir() & "/"
+        ProjectDir = GeoWEPPDir & "Projects/Valley/"
+        OutletLat = "46.74"
+        OutletLong = "-117.20"
+        CliSelector.Show()
+        Using New Dialogs(GeoWEPPDir & "own.par")
             CliSelector.cmdBrowse.PerformClick()
         End Using
         CliSelector.cmdUseOwnFile.PerformClick()
-        Assert.Equal(File.ReadAllText(own), File.ReadAllText(ProjectDir & "OriginalProject.par"))
-        Assert.Equal({"POMEROY WA                               456610 0", "36.45"}, {CliStation.lblOCliFile.Text, CliStation.lblMeanMaxT1.Text})
+        Console.WriteLine(CliStation.lblOCliFile.Text & " | " & CliStation.lblMeanMaxT1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub YourOwnParFileIsCopiedIntoTheProjectAndUsed()
+        Dim install As String = Example("prism")
+        Dim own As String = install & "own.par"
+        File.Copy(install & "PRISM_Files/Prism_Par/wa456610.PAR", own)
+        Assert.Contains("POMEROY WA                               456610 0 | 36.45", Child("GWPrismTests", "OwnPar", install))
+        Assert.Equal(File.ReadAllText(own), File.ReadAllText(install & "Projects/Valley/OriginalProject.par"))
     End Sub
 
     <Fact>

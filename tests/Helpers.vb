@@ -20,12 +20,15 @@ Module Helpers
         Return dir
     End Function
 
-    ' Runs in a process of its own a part of a test that ends the program (with End), or whose
-    ' started programs' output is to be seen: Tests.exe calls the Shared Sub Part of the class
+    ' Runs in a process of its own a part of a test that ends the program (with End), shows a file
+    ' dialog, or whose started programs' output is to be seen: Tests.exe calls the Shared Sub Part of the class
     ' Tests.Owner in the folder Dir, handing it the answers if it takes them. Returns what it and
     ' the programs it started wrote.
     Function Child(owner As String, part As String, dir As String, ParamArray answers() As String) As String
         Dim info As New ProcessStartInfo("mono", """" & Path.Combine(AppContext.BaseDirectory, "Tests.exe") & """ " & owner & " " & part & " " & String.Join(" ", answers)) With {.UseShellExecute = False, .WorkingDirectory = dir, .RedirectStandardOutput = True}
+        ' A home of its own, so that no file dialog opens on a folder an earlier run or the user left
+        ' in ~/.mono/mwf_config.
+        info.EnvironmentVariables("HOME") = NewFolder()
         Using p = Process.Start(info)
             Dim output = p.StandardOutput.ReadToEndAsync()
             If Not p.WaitForExit(60000) Then p.Kill()

@@ -20,11 +20,20 @@ Public Class ModelFolder
     ' Waits until the model batch has written absFLoss.asc and ended.
     Public Shared Sub WaitForModel(dir As String)
         Dim until As Date = Date.Now.AddSeconds(60)
-        Do Until File.Exists(dir & "absFLoss.asc") AndAlso Not Process.GetProcesses().Any(Function(p) p.ProcessName.StartsWith("python"))
+        Do Until File.Exists(dir & "absFLoss.asc") AndAlso Not Process.GetProcesses().Any(AddressOf IsPython)
             Threading.Thread.Sleep(200)
             If Date.Now > until Then Exit Do
         Loop
     End Sub
+
+    ' A listed process may end before its name is read; it is then no model to wait for.
+    Private Shared Function IsPython(p As Process) As Boolean
+        Try
+            Return p.ProcessName.StartsWith("python")
+        Catch ex As InvalidOperationException
+            Return False
+        End Try
+    End Function
 End Class
 
 Public Class ModelTaskTests
