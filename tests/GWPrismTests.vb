@@ -8,21 +8,23 @@ Public Class GWPrismTests
     ' The example install and project, with the start's folders, an outlet and the selector shown.
     Private Shared Function Start(lat As String, lon As String) As String
         Dim install As String = Example("prism")
-        GeoWEPPDir = install
-        ProjectDir = install & "Projects/Valley/"
-        OutletLat = lat
-        OutletLong = lon
+        Outlet(install, lat, lon)
         CliSelector.Show()
         Return install
     End Function
 
+    ' The start's folders for an example install, and the outlet.
+    Private Shared Sub Outlet(install As String, lat As String, lon As String)
+        GeoWEPPDir = install
+        ProjectDir = install & "Projects/Valley/"
+        OutletLat = lat
+        OutletLong = lon
+    End Sub
+
     ' AcceptWritesTheModifiedClimate's part in the install folder (Accept ends the program): takes
     ' the closest station, modifies January and the location, and accepts.
     Public Shared Sub Accept()
-        GeoWEPPDir = CurDir() & "/"
-        ProjectDir = GeoWEPPDir & "Projects/Valley/"
-        OutletLat = "46.74"
-        OutletLong = "-117.20"
+        Outlet(CurDir() & "/", "46.74", "-117.20")
         GettingClimateFile()
         PopulateCliForm()
         CliStation.txtPMaxT1.Text = "40.00"
@@ -76,10 +78,7 @@ Public Class GWPrismTests
     ' YourOwnParFileIsCopiedIntoTheProjectAndUsed's part in the install folder (it shows a file
     ' dialog): own.par picked and used.
     Public Shared Sub OwnPar()
-        GeoWEPPDir = CurDir() & "/"
-        ProjectDir = GeoWEPPDir & "Projects/Valley/"
-        OutletLat = "46.74"
-        OutletLong = "-117.20"
+        Outlet(CurDir() & "/", "46.74", "-117.20")
         CliSelector.Show()
         Using New Dialogs(GeoWEPPDir & "own.par")
             CliSelector.cmdBrowse.PerformClick()
