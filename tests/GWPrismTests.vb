@@ -68,6 +68,12 @@ Public Class GWPrismTests
     Public Sub AStationPickedByStateStandsForTheOutlet()
         Start("46.74", "-117.20")
         CliSelector.cbxSt_Name.SelectedItem = "Washington - wa"
+        CliSelector.cbxStaList.SelectedItem = "POMEROY - 456610"
+        ' Another state: none of its stations is chosen yet, so Use waits for one.
+        CliSelector.cbxSt_Name.SelectedItem = "Idaho - id"
+        Assert.Equal({"MOSCOW - 106152"}, CliSelector.cbxStaList.Items.Cast(Of String)().ToArray())
+        Assert.False(CliSelector.cmdUseNewSta.Enabled)
+        CliSelector.cbxSt_Name.SelectedItem = "Washington - wa"
         Assert.Equal({"PULLMAN 2 NW - 456789", "COLFAX 1 NW - 451504", "POMEROY - 456610"}, CliSelector.cbxStaList.Items.Cast(Of String)().ToArray())
         CliSelector.cbxStaList.SelectedItem = "COLFAX 1 NW - 451504"
         CliSelector.cmdUseNewSta.PerformClick()
@@ -76,14 +82,14 @@ Public Class GWPrismTests
     End Sub
 
     ' YourOwnParFileIsCopiedIntoTheProjectAndUsed's part in the install folder (it shows a file
-    ' dialog): own.par picked and used.
-    Public Shared Sub OwnPar()
+    ' dialog): the file answers(0) of the install picked and used.
+    Public Shared Sub OwnPar(answers() As String)
         Outlet(CurDir() & "/", "46.74", "-117.20")
         CliSelector.Show()
-        Using New Dialogs(GeoWEPPDir & "own.par")
+        Using New Dialogs(GeoWEPPDir & answers(0))
             CliSelector.cmdBrowse.PerformClick()
+            CliSelector.cmdUseOwnFile.PerformClick()
         End Using
-        CliSelector.cmdUseOwnFile.PerformClick()
         Console.WriteLine(CliStation.lblOCliFile.Text & " | " & CliStation.lblMeanMaxT1.Text)
     End Sub
 
@@ -92,7 +98,10 @@ Public Class GWPrismTests
         Dim install As String = Example("prism")
         Dim own As String = install & "own.par"
         File.Copy(install & "PRISM_Files/Prism_Par/wa456610.PAR", own)
-        Assert.Contains("POMEROY WA                               456610 0 | 36.45", Child("GWPrismTests", "OwnPar", install))
+        Assert.Contains("POMEROY WA                               456610 0 | 36.45", Child("GWPrismTests", "OwnPar", install, "own.par"))
+        Assert.Equal(File.ReadAllText(own), File.ReadAllText(install & "Projects/Valley/OriginalProject.par"))
+        ' The project's own copy picked in its turn is used as it is.
+        Assert.Contains("POMEROY WA                               456610 0 | 36.45", Child("GWPrismTests", "OwnPar", install, "Projects/Valley/OriginalProject.par"))
         Assert.Equal(File.ReadAllText(own), File.ReadAllText(install & "Projects/Valley/OriginalProject.par"))
     End Sub
 
@@ -149,6 +158,11 @@ Public Class GWPrismTests
             CliStation.cmdChgAnnMeanP.PerformClick()
         End Using
         Assert.Equal(FormatNumber(CDbl(CliStation.lblMeanP1.Text) / annual * 33, 2), CliStation.txtPPrec1.Text)
+        ' -1 puts the station's months and annual total back.
+        Using answers As New Dialogs("-1")
+            CliStation.cmdChgAnnMeanP.PerformClick()
+        End Using
+        Assert.Equal({CliStation.lblMeanP1.Text, CliStation.lblAnnualMeanPrec.Text}, {CliStation.txtPPrec1.Text, CliStation.cmdChgAnnMeanP.Text})
     End Sub
 
     <Fact>
@@ -169,6 +183,8 @@ Public Class GWPrismTests
         Assert.Equal("1", PrismGrid.lblSMP1.Text)
         Assert.Equal("For modifying CLIMATE at 46.74 N 117.20 W and 2545 ft elevation", PrismGrid.lblStaLocInfo.Text)
         Assert.Equal("PRISM Location: 46.73 N 117.19 W and " & PrismGrid.lblEGrid5.Text & " ft elevation", PrismGrid.lblPrismLocInfo.Text)
+        ' 0.73 degrees are 43 minutes 48 seconds, 0.19 are 11 minutes 24 seconds.
+        Assert.Equal({46, 43, 48, -117, -11, -24}, {PrismLatDeg, PrismLatMin, PrismLatSec, PrismLongDeg, PrismLongMin, PrismLongSec})
     End Sub
 
     <Fact>

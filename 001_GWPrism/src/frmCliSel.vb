@@ -47,6 +47,7 @@ Public Class frmCliSel
 
         cbxStaList.Text = "Select Station Name"
         cbxStaList.Items.Clear()
+        cmdUseNewSta.Enabled = False
 
         Do While stasearch.Peek <> -1
             ' Each line needs at least three ";" fields (state code, station name, station
@@ -60,6 +61,7 @@ Public Class frmCliSel
 
             End If
         Loop
+        stasearch.Close()
 
         Exit Sub
         RunError:
@@ -108,6 +110,10 @@ Public Class frmCliSel
         cmdUseNewSta.Enabled = True      'This activates the Use button for the new Selected station
     End Sub
 
+    Private Sub cbxStaList_TextUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxStaList.TextUpdate
+        cmdUseNewSta.Enabled = False     'Typed text names no station from the list
+    End Sub
+
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
         On Error GoTo RunError
         webpage = "explorer """ & GeoWEPPDir & "PRISM_Files\PrismHelp.htm"""
@@ -145,11 +151,13 @@ Public Class frmCliSel
 
         CliFileName = txtOwnParFile.Text
         ' File.Copy without overwrite fails when the target exists, so the old copy is removed
-        ' first.
-        If File.Exists(ProjectDir & "OriginalProject.par") = True Then
-            File.Delete(ProjectDir & "OriginalProject.par")
+        ' first. The project's own copy, when picked, is used as it is.
+        If LCase(Path.GetFullPath(CliFileName)) <> LCase(Path.GetFullPath(ProjectDir & "OriginalProject.par")) Then
+            If File.Exists(ProjectDir & "OriginalProject.par") = True Then
+                File.Delete(ProjectDir & "OriginalProject.par")
+            End If
+            File.Copy(CliFileName, ProjectDir & "OriginalProject.par")
         End If
-        File.Copy(CliFileName, ProjectDir & "OriginalProject.par")
         Me.Hide()
         Call PopulateCliForm()
 

@@ -279,7 +279,7 @@ L0:
 		On Error GoTo L0
 		' Display a help file.
 		
-		webpage = "explorer " & GeoWEPPDir & "PRISM_Files\PrismHelp3.htm"
+		webpage = "explorer """ & GeoWEPPDir & "PRISM_Files\PrismHelp3.htm"""
 		' Opens the help page through explorer, maximized and focused, without waiting for it to
 		' close.
 		ret = Shell(webpage, AppWinStyle.MaximizedFocus, False)
@@ -297,7 +297,7 @@ L0:
         On Error GoTo L0
         
 		' fill in the text boxes in CliStation with the values from PRISM
-		CliStation.lblMMP.Text = "PRISM " & CliStation.lblMMP.Text
+		If Mid(CliStation.lblMMP.Text, 1, 5) <> "PRISM" Then CliStation.lblMMP.Text = "PRISM " & CliStation.lblMMP.Text
 		
         CliStation.txtPPrec1.Text = Me.lblPMP1.Text
         CliStation.txtPPrec2.Text = Me.lblPMP2.Text
@@ -441,16 +441,16 @@ L0:
 
 		PrismLongMin = PrismLongMin + (2 * LongChng)
 		PrismLongSec = PrismLongSec + (30 * LongChng)
-		If PrismLatSec >= 60 Then
+		If PrismLongSec >= 60 Then
 			PrismLongSec = PrismLongSec - 60
 			PrismLongMin = PrismLongMin + 1
 		End If
-        If PrismLatSec < 0 Then
+        If PrismLongSec < 0 Then
             PrismLongSec = PrismLongSec + 60
             PrismLongMin = PrismLongMin - 1
         End If
 
-        If PrismLatMin >= 60 Then
+        If PrismLongMin >= 60 Then
             PrismLongMin = PrismLongMin - 60
             PrismLongDeg = PrismLongDeg + 1
         End If

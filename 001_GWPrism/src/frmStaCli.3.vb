@@ -376,7 +376,6 @@ EClapseRate:
             ' after all 12 months convert, so a bad month value leaves the column as it was.
             If strMeanP <> "" Then
                 NewAnnMeanP = CDbl(strMeanP)
-                cmdChgAnnMeanP.Text = FormatNumber(NewAnnMeanP, 2, TriState.True)
                 For I = 0 To 11
                     strMeanP = SMeanP(I) 'assign the temp string to the array of strings
                     dblMeanP = CDbl(strMeanP)
@@ -386,6 +385,7 @@ EClapseRate:
                     strMeanP = FormatNumber(dblMeanP, 2)
                     SMeanP(I) = strMeanP
                 Next I
+                cmdChgAnnMeanP.Text = FormatNumber(NewAnnMeanP, 2, TriState.True)
             End If
             txtPPrec1.Text = SMeanP(0)
             txtPPrec2.Text = SMeanP(1)
@@ -454,7 +454,6 @@ NotNumeric:
             SNumWD(11) = txtPWetDays12.Text
             If strNumWD <> "" Then
                 NewAnnNumWD = CDbl(strNumWD)
-                cmdChgAnnNumWDs.Text = FormatNumber(NewAnnNumWD, 2, TriState.True)
                 For I = 0 To 11
                     strNumWD = SNumWD(I) 'assign the temp string to the array of strings
                     dblNumWD = CDbl(strNumWD)
@@ -464,6 +463,7 @@ NotNumeric:
                     strNumWD = FormatNumber(dblNumWD, 2)
                     SNumWD(I) = strNumWD
                 Next I
+                cmdChgAnnNumWDs.Text = FormatNumber(NewAnnNumWD, 2, TriState.True)
             End If
             txtPWetDays1.Text = SNumWD(0)
             txtPWetDays2.Text = SNumWD(1)

@@ -224,35 +224,24 @@ Module modPrism
             ' Finishing up PRISM Location by having
             ' PRISM Lat/Long information in degree, minute, second format.
             ' Latitude
-            Dim Temp, TempHundred As Double
+            Dim Temp As Double
             Dim TempInt As Integer
-            ' The two decimal digits are read as hundredths of a degree and scaled by 0.6 into
-            ' minutes. Assigning to Integer rounds. 40.25 gives 40, 15, 0. Seconds use the digits
-            ' past the hundredths, which the earlier round to two places leaves near zero.
+            ' The fraction of a degree is taken in whole seconds (rounded), then split into minutes
+            ' and seconds. 40.25 gives 40, 15, 0, and 46.73 gives 46, 43, 48.
             Temp = PrismLat Mod 1
             PrismLatDeg = PrismLat - Temp
-            TempHundred = Temp * 100
-            Temp = TempHundred Mod 1
-            TempInt = TempHundred - Temp
-            PrismLatMin = TempInt * 0.6
-            TempHundred = Temp * 100
-            Temp = TempHundred Mod 1
-            TempInt = TempHundred - Temp
-            PrismLatSec = TempInt * 0.6
+            TempInt = Math.Round(Temp * 3600)
+            PrismLatMin = TempInt \ 60
+            PrismLatSec = TempInt Mod 60
 
             ' Longitude
             Temp = PrismLong Mod 1
             ' Mod keeps the sign of the dividend, so all three longitude parts come out negative:
             ' -100.25 gives -100, -15, 0.
             PrismLongDeg = PrismLong - Temp
-            TempHundred = Temp * 100
-            Temp = TempHundred Mod 1
-            TempInt = TempHundred - Temp
-            PrismLongMin = TempInt * 0.6
-            TempHundred = Temp * 100
-            Temp = TempHundred Mod 1
-            TempInt = TempHundred - Temp
-            PrismLongSec = TempInt * 0.6
+            TempInt = Math.Round(Temp * 3600)
+            PrismLongMin = TempInt \ 60
+            PrismLongSec = TempInt Mod 60
 
         Catch ex As Exception
             MsgBox("An Internal Error has occurred. Try PRISM again; " _
