@@ -26,14 +26,25 @@ Public Class ArcGeoWEPPTests
         End Using
     End Sub
 
-    ' Parts Child runs in the install folder: a project loaded through the file dialog, and the
-    ' examples listed and Other opened.
-    Public Shared Sub LoadProject()
+    ' Parts Child runs in the install folder: the project file answers(0) loaded through the file
+    ' dialog, the examples listed and Other opened, and your own data loaded with its boxes
+    ' answered in turn.
+    Public Shared Sub LoadProject(answers() As String)
         Dim w As New Wizard
         w.Show()
-        Using New Dialogs(CurDir() & "/Examples/Valley/ArcGeoWEPP.mxd")
+        Using New Dialogs(CurDir() & "/" & answers(0))
             w.cmdLdProj.PerformClick()
         End Using
+        Console.WriteLine("wizard shown: " & w.Visible)
+    End Sub
+
+    Public Shared Sub OwnData(answers() As String)
+        Dim form As New OwnASCII
+        form.Show()
+        Using New Dialogs(answers.Select(Function(a) If(a.StartsWith("MyData/"), CurDir() & "/" & a, a)).ToArray())
+            form.cmdOk.PerformClick()
+        End Using
+        Console.WriteLine("wizard shown: " & Application.OpenForms.OfType(Of Wizard)().Any(Function(w) w.Visible))
     End Sub
 
     Public Shared Sub OpenExample()
@@ -49,7 +60,34 @@ Public Class ArcGeoWEPPTests
     <Fact>
     Public Sub LoadAnExistingProjectRunsItsBatch()
         Dim install As String = Example("install")
-        Assert.Contains("arcmap: opened map document " & install & "Examples/Valley/ArcGeoWEPP.mxd", Child("ArcGeoWEPPTests", "LoadProject", install))
+        Assert.Contains("arcmap: opened map document " & install & "Examples/Valley/ArcGeoWEPP.mxd", Child("ArcGeoWEPPTests", "LoadProject", install, "Examples/Valley/ArcGeoWEPP.mxd"))
+        ' A map document under another name is no program to start: the wizard comes back.
+        File.Copy(install & "Examples/Valley/ArcGeoWEPP.mxd", install & "Examples/Valley/Other.mxd")
+        Dim output = Child("ArcGeoWEPPTests", "LoadProject", install, "Examples/Valley/Other.mxd")
+        Assert.Contains("LdPrjErr", output)
+        Assert.Contains("wizard shown: True", output)
+    End Sub
+
+    <Fact>
+    Public Sub LoadYourOwnAsciiDataMakesTheProjectAndOpensItsMap()
+        Dim install As String = Example("install")
+        Dim project As String = install & "Projects/Mine/"
+        ' Soil and land use grids whose description files are not at hand: both are made.
+        Dim output = Child("ArcGeoWEPPTests", "OwnData", install, "Mine", "MyData/dem.asc", "Yes", "MyData/soil.asc", "Yes", "Cancel", "OK", "Yes", "MyData/landuse.asc", "Yes", "Cancel", "OK", "No", "OK")
+        Assert.Contains("arcmap: opened map document " & install & "Projects/Mine/ArcGeoWEPP.mxd", output)
+        Assert.Equal({"1,,Keith Soil", "7,,Keith Soil", "2,,Keith Soil"}, File.ReadAllLines(project & "soilsmap.txt").Skip(1))
+        Assert.Equal({"3 Grass", "5 Grass"}, File.ReadAllLines(project & "landcov.txt").Skip(1))
+        Assert.Equal(File.ReadAllText(install & "MyData/dem.asc"), File.ReadAllText(project & "dem.asc"))
+        Assert.True(File.Exists(project & "netful.asc"))
+        ' The project again, its folder emptied; no land use grid picked: none is added.
+        output = Child("ArcGeoWEPPTests", "OwnData", install, "Mine", "Yes", "MyData/dem.asc", "No", "OK", "Yes", "Cancel", "OK", "No", "OK")
+        Assert.Contains("arcmap: opened map document", output)
+        Assert.False(File.Exists(project & "soilsmap.asc") Or File.Exists(project & "landcov.asc"))
+        ' No name given: nothing is made or emptied, and the wizard comes back.
+        output = Child("ArcGeoWEPPTests", "OwnData", install, "Cancel", "OK")
+        Assert.Contains("ASCII Load process cancelled.", output)
+        Assert.Contains("wizard shown: True", output)
+        Assert.True(File.Exists(project & "dem.asc"))
     End Sub
 
     <Fact>

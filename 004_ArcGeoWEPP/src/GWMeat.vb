@@ -382,6 +382,7 @@ L0:
         deststream.Close()
         Exit Sub
 L0:
+        If Not sourcestream Is Nothing Then sourcestream.Close()
         MsgBox("An error has occurred. CODE TEMPDEM1.", 0, "Temp DEM Creation Error")
     End Sub
 #End Region
@@ -550,8 +551,8 @@ L0:
     End Function
     ''' <summary>
     ''' Rows are read until the end of the stream, so the row count comes from the file. A row or
-    ''' column beyond GRID's bounds raises an error, and the rows already copied stay. Cells past
-    ''' the end of a short row keep their previous values.
+    ''' column beyond GRID's bounds, or a row that does not parse, raises an error that goes on
+    ''' to the caller after the message. Cells past the end of a short row keep their previous values.
     ''' </summary>
     Public Sub CopyGRID(ByRef GRID(,) As Integer, ByRef File As IO.StreamReader, Optional ByVal Flag As Boolean = True)
         On Error GoTo L0
@@ -576,6 +577,8 @@ L0:
         Exit Sub
 L0:
         MsgBox("An error has occured. Error code: CGridErr", , "AGW Internal Error")
+        ' The caller gets the error too, so it writes nothing from a partial grid.
+        Err.Raise(Err.Number, , Err.Description)
     End Sub
     ''' <summary>
     ''' Returns the count minus one, the highest index: "nrows 36" gives 35. LineNumber 1 reads

@@ -250,8 +250,9 @@ Module Module1
         deststream.Close()
         Exit Sub
 L0:
-        ' Any failure, from a missing file to a short row, ends here with one message. A failure
-        ' while writing can leave tmpdem1.dat partly written.
+        ' Any failure, from a missing file to a short row, ends here with one message, dem.asc
+        ' closed. A failure while writing can leave tmpdem1.dat partly written.
+        If Not sourcestream Is Nothing Then sourcestream.Close()
         MsgBox("An error has occurred. CODE TEMPDEM1.", 0, "Temp DEM Creation Error")
     End Sub
 #End Region

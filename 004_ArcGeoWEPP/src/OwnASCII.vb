@@ -32,8 +32,8 @@ Public Class OwnASCII
         Dim fileiter As Integer
         Dim addTopo As OpenFileDialog = New OpenFileDialog()
 
-        ' Any runtime error jumps to ASCIIErr, which only shows a message, so the files created up
-        ' to that point stay in the project folder.
+        ' Any runtime error jumps to ASCIIErr, which shows a message and a new Wizard form; the files
+        ' created up to that point stay in the project folder.
         On Error GoTo ASCIIErr
         Dim CP As String
         Dim f As IO.StreamWriter
@@ -61,6 +61,14 @@ Public Class OwnASCII
 
             ' Spaces become underscores, so "My Project" turns into the folder My_Project.
             WorkingProjectDir = InputBox("Provide a project name. No Spaces!", "Working Project Name", "My_Project")
+            ' A cancelled or empty name would leave the Projects folder itself, so the load ends
+            ' as it does without a DEM.
+            If WorkingProjectDir = "" Then
+                MsgBox("ASCII Load process cancelled.", MsgBoxStyle.OKOnly, "Project Name Required! Process Cancelled.")
+                frmStat.Hide()
+                FormHome.Show()
+                Exit Sub
+            End If
             WorkingProjectDir = Replace(WorkingProjectDir, " ", "_") 'User may forget the underscores
             WorkingProjectDir_t = CP + "\Projects\" & WorkingProjectDir
             Dim di As New IO.DirectoryInfo(WorkingProjectDir_t)
@@ -156,6 +164,7 @@ Public Class OwnASCII
                 If response = 6 Then
                     frmStat.txtStatus.AppendText("Load Soilsmap.txt ...")
                     dlg.InitialDirectory = CP
+                    dlg.FileName = ""   'Reset last selection
                     dlg.Filter = "Text files (*.txt)|*.txt"
                     dlg.FilterIndex = 2
                     dlg.RestoreDirectory = True
@@ -173,6 +182,7 @@ Public Class OwnASCII
                         If response = 6 Then
                             frmStat.txtStatus.AppendText("Load Soilsdb.txt ...")
                             dlg.InitialDirectory = CP
+                            dlg.FileName = ""   'Reset last selection
                             dlg.Filter = "Text files (*.txt)|*.txt"
                             dlg.FilterIndex = 2
                             dlg.RestoreDirectory = True
@@ -214,6 +224,7 @@ Public Class OwnASCII
         If response = 6 Then
             frmStat.txtStatus.AppendText("Load Landuse Layer ...")
             dlg.InitialDirectory = CP
+            dlg.FileName = ""   'Reset last selection
             dlg.Filter = "ASCII files (*.asc)|*.asc"
             dlg.FilterIndex = 2
             dlg.RestoreDirectory = True
@@ -228,6 +239,7 @@ Public Class OwnASCII
                 If response = 6 Then
                     frmStat.txtStatus.AppendText("Load Landcov.txt ...")
                     dlg.InitialDirectory = CP
+                    dlg.FileName = ""   'Reset last selection
                     dlg.Filter = "Text files (*.txt)|*.txt"
                     dlg.FilterIndex = 2
                     dlg.RestoreDirectory = True
@@ -247,6 +259,7 @@ Public Class OwnASCII
                         If response = 6 Then
                             frmStat.txtStatus.AppendText("Load Landusedb.txt ...")
                             dlg.InitialDirectory = CP
+                            dlg.FileName = ""   'Reset last selection
                             dlg.Filter = "Text files (*.txt)|*.txt"
                             dlg.FilterIndex = 2
                             dlg.RestoreDirectory = True
@@ -290,6 +303,7 @@ Public Class OwnASCII
             While AddAnotherFile = True
                 'Load topo file
                 addTopo.InitialDirectory = CP
+                addTopo.FileName = ""          'Reset last selection
                 addTopo.Filter = "Load Topo Image (*.tif)|*.tif"
                 addTopo.FilterIndex = 2
                 addTopo.RestoreDirectory = True
@@ -300,7 +314,7 @@ Public Class OwnASCII
                     FileCopy(filestring, (WorkingProjectDir_t & "\Topo" & hist2 & ".tif"))
                     ' The world file is looked up beside the image with .tfw in place of .tif and
                     ' copied under the same number, so it stays paired with its image.
-                    filePath = Replace(filestring, ".tif", ".tfw")
+                    filePath = Replace(filestring, ".tif", ".tfw", , , CompareMethod.Text)
                     If File.Exists(filePath) Then
                         FileCopy(filePath, (WorkingProjectDir_t & "\Topo" & hist2 & ".tfw"))
                     End If
@@ -330,6 +344,7 @@ Public Class OwnASCII
         For fileiter = 0 To 4
             DefaultfilePath = iReader.ReadLine()
         Next fileiter
+        iReader.Close()
 
         GWMeat.CreateTMPDEM1DAT(WorkingProjectDir_t & "\")
         GWMeat.CreateCMD2TXT(WorkingProjectDir_t & "\", DefaultfilePath & "\")
@@ -364,7 +379,9 @@ Public Class OwnASCII
         End
 
 ASCIIErr:
-        MsgBox("An error has occured. Error code: ASCIIErr", , "AGW Internal Error")
+        MsgBox("An error has occured. Error code: ASCIIErr" & vbCrLf & Err.Description, , "AGW Internal Error")
+        frmStat.Hide()
+        FormHome.Show()
         Exit Sub
     End Sub
 
@@ -381,7 +398,7 @@ ASCIIErr:
         Dim arrayCount, i As Integer
         Dim blowcount As Boolean
 
-        ' On error only a message is shown, and any reader or writer already opened is not closed.
+        ' On error a message is shown, after any reader or writer already opened is closed.
         On Error GoTo ULegErr
         blowcount = True
         foldLeg = "<p>"
@@ -398,6 +415,8 @@ ASCIIErr:
                 blowcount = False
             End If
             PrVal = fileR.ReadLine()
+            ' A blank line, or the end of a file that holds only the header, has no code.
+            If PrVal = "" Then Continue While
 
             ' A line starting with "<p>" is replaced by the line after it.
             If PrVal.StartsWith(foldLeg) Then  'Should fall into a second line, ditch it
@@ -435,6 +454,8 @@ ASCIIErr:
         Exit Sub
 
 ULegErr:
+        If Not fileR Is Nothing Then fileR.Close()
+        If Not FW Is Nothing Then FW.Close()
         MsgBox("An error has occured. Error code: ULegErr", , "AGW Internal Error")
         Exit Sub
     End Sub

@@ -87,6 +87,7 @@ End Sub
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: LdPrjErr", , "AGW Internal Error")
+        Me.Show()
 End Sub
 
 Private Sub cmdUSDALink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUSDALink.Click
