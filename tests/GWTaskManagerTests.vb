@@ -78,6 +78,14 @@ Public Class GWTaskManagerTests
     End Sub
 
     <Fact>
+    Public Sub VBFlowGivesARingDrainingWhollyToItsChannelCellOneLabel()
+        Dim grid(2, 2) As Integer, bound(2, 2) As Integer, ring(2, 2) As Integer
+        Dim flow = New Integer(,) {{9, 8, 7}, {6, 0, 4}, {3, 2, 1}}
+        Assert.True(Threading.Tasks.Task.Run(Sub() CreateNeighborhood(1, 1, grid, flow, bound, ring)).Wait(10000), "CreateNeighborhood did not end")
+        Assert.Equal(New Integer(,) {{10, 10, 10}, {10, 0, 10}, {10, 10, 10}}, ring)
+    End Sub
+
+    <Fact>
     Public Sub MoveDataArchivesTheRunAndResetsIt()
         Dim d As String = NewFolder()
         Directory.CreateDirectory(d & "Reports")
@@ -115,7 +123,7 @@ Public Class GWTaskManagerTests
             CopyGRID(grid, r)
         End Using
         Assert.Equal(New Integer(,) {{0, 21, 24}, {22, 23, 0}}, grid)
-        ' (45 + 1) \ 30 gives column 1, and y 10 the bottom row.
+        ' 45 / 30 gives column 1, and y 10 the bottom row.
         Assert.Equal("23", CheckCellData(d, "1045", "10"))
         Assert.Equal("24", CheckCellData(d, "1088", "31"))
         Assert.Equal("0", CheckCellData(d, "1000", "50"))

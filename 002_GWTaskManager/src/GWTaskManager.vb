@@ -188,6 +188,8 @@ GValErr:
         Exit Sub
 CGridErr:
         MsgBox("An error has occured. Error code: CGridErr", MsgBoxStyle.ApplicationModal + MsgBoxStyle.OKOnly, "GWTask Internal Error")
+        ' The caller gets the error too, so it writes nothing from a partial grid.
+        Err.Raise(Err.Number, , Err.Description)
     End Sub
 
 
@@ -336,13 +338,13 @@ KRErr:
                 Loop
                 'Check if Land Management is NULL
                 sourcefile = System.IO.File.OpenText(WorkingDir & "weppshed.txt")
+                'Done unless Land Management is NULL
+                bDone = True
                 While sourcefile.Peek <> -1
                     Line = sourcefile.ReadLine
                     If Line = "management[" & Hillnum & "] = [null]" Then
                         MsgBox("Land Management has been set to NULL. Try double clicking your selection.", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Land Management is NULL!")
-                    Else
-                        'This point was reached b/c Land Management is not NULL and you can continue on
-                        bDone = True
+                        bDone = False
                     End If
                 End While
                 sourcefile.Close()
@@ -378,13 +380,13 @@ KRErr:
                 Loop
                 'Check if Soil is NULL
                 sourcefile = System.IO.File.OpenText(WorkingDir & "weppshed.txt")
+                'Done unless Soil is NULL
+                bDone = True
                 While sourcefile.Peek <> -1
                     Line = sourcefile.ReadLine
                     If Line = "soil[" & Hillnum & "] = [null]" Then
                         MsgBox("Soil Parameter has been set to NULL. Try double clicking your selection.", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "Soil Paramter is NULL!")
-                    Else
-                        'This point was reached b/c Soil is not NULL and you can continue on
-                        bDone = True
+                        bDone = False
                     End If
                 End While
                 sourcefile.Close()
@@ -453,6 +455,7 @@ ChHPErr:
                         Soil = Trim(line)
                     End If
                 End While
+                source.Close()
 
 
                 'This portion of the code creates a project file
@@ -644,11 +647,11 @@ WOHErr:
         Next j
         objCurrentFile.Close()
         Dim pointerX As Integer, pointerY As Integer
-        ' Integer division picks the cell, and Y is flipped because row 0 is the top line.
-        ' Example: xllcorner 1000, cellsize 30 and X 1045 give (45 + 1) \ 30 = 1. With 100 rows,
-        ' yllcorner 0 and Y 10, (10 + 1) \ 30 = 0, so the row is 99, the bottom line.
-        pointerX = ((CSng(XCoord) - XL) + 1) \ CellSize
-        pointerY = NumRows - (((CSng(YCoord) - YL) + 1) \ CellSize) 'Fixes Decimal Errors
+        ' The whole cells from the corner pick the cell, and Y is flipped because row 0 is the top
+        ' line. Example: xllcorner 1000, cellsize 30 and X 1045 give Int(45 / 30) = 1. With 100
+        ' rows, yllcorner 0 and Y 10, Int(10 / 30) = 0, so the row is 99, the bottom line.
+        pointerX = Int((CSng(XCoord) - XL) / CellSize)
+        pointerY = NumRows - Int((CSng(YCoord) - YL) / CellSize)
         Return sCellString(pointerY, pointerX)
         Exit Function
 ChCDErr:
@@ -1719,8 +1722,6 @@ HInfoErr:
             For i = 0 To 5
                 objCurrentFile2.ReadLine()
             Next i
-            NumRows -= 1
-            NumCols -= 1
             For j = 0 To NumRows
                 length = objCurrentFile2.ReadLine
                 length = Trim(length)
@@ -2417,6 +2418,8 @@ CkChanErr:
                         Exit While
                     End If
                     Neighbors(0, 1) = Neighbors(0, 2)
+                    ' One pass round the ring reaches every neighbour that can take the label.
+                    start = False
                 End While
             Else
                 Neighbors(1, 0) = k
