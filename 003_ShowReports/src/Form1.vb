@@ -28,7 +28,7 @@ Partial Public Class Form1
 
         'retrieve files
 
-        strFilename = Directory.GetFiles(strPath)
+        strFilename = Directory.GetFiles(strPath, "*.txt")
 
         intMax = strFilename.Length
 
@@ -40,11 +40,9 @@ Partial Public Class Form1
 
             'strip out file path and txt modifier
 
-            strList = System.IO.Path.GetFileName(strList)
-            ' Replace drops every ".txt" in the name, not just the extension, and non-.txt files
-            ' are listed too; cmdShow rebuilds the path by appending ".txt", so a listed name must
-            ' map back to its file that way.
-            strList = Replace(strList, ".txt", "")
+            ' Only the .txt files are listed, by name without the extension, since cmdShow rebuilds
+            ' the path by appending ".txt".
+            strList = System.IO.Path.GetFileNameWithoutExtension(strList)
 
             'load into box
 
