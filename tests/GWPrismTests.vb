@@ -147,9 +147,10 @@ Public Class GWPrismTests
         CliFileName = install & "PRISM_Files/Prism_Par/wa456789.PAR"
         PopulateCliForm()
         Dim annual As Double = CDbl(CliStation.lblAnnualMeanPrec.Text)
-        Using answers As New Dialogs("36", "5")
+        Using answers As New Dialogs("36", "5", "100")
             CliStation.cmdChgAnnMeanP.PerformClick()
             CliStation.cmdChgNumWDs.PerformClick()
+            CliStation.cmdChgAnnNumWDs.PerformClick()
         End Using
         CliStation.cmdClear.PerformClick()
         Assert.Equal({CliStation.lblAnnualMeanPrec.Text, CliStation.lblAnnualWetD.Text, "0%", "0%"}, {CliStation.cmdChgAnnMeanP.Text, CliStation.cmdChgAnnNumWDs.Text, CliStation.cmdChgMeanP.Text, CliStation.cmdChgNumWDs.Text})
