@@ -552,7 +552,8 @@ L0:
     ''' <summary>
     ''' Rows are read until the end of the stream, so the row count comes from the file. A row or
     ''' column beyond GRID's bounds, or a row that does not parse, raises an error that goes on
-    ''' to the caller after the message. Cells past the end of a short row keep their previous values.
+    ''' to the caller after the message. Cells past the end of a short row keep their previous
+    ''' values.
     ''' </summary>
     Public Sub CopyGRID(ByRef GRID(,) As Integer, ByRef File As IO.StreamReader, Optional ByVal Flag As Boolean = True)
         On Error GoTo L0
