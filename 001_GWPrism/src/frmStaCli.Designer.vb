@@ -1,5 +1,4 @@
 Partial Class frmStaCli
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents lblMeanP7 As System.Windows.Forms.Label
     Friend WithEvents lblMeanP6 As System.Windows.Forms.Label

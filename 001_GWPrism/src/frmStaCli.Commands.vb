@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Partial Public Class frmStaCli
-    Inherits System.Windows.Forms.Form
     Private Sub cmdClear_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdClear.Click
 
         On Error GoTo ECClearStaCli

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Partial Public Class frmStaCli
-	Inherits System.Windows.Forms.Form
 #Region "Windows Form Designer generated code "
 	
 	Friend WithEvents txtPPrec11 As System.Windows.Forms.TextBox

@@ -1,5 +1,4 @@
 Partial Public Class frmStaCli
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Scaling always starts from the lblMeanP labels, which hold the station values, not from the
