@@ -191,7 +191,7 @@ Public Class GWPrismTests
     <Fact>
     Public Sub LineAndCoordinateRules()
         Assert.Equal({12D, 345D, 6.5D}, GetDecValues("  12          345 6.5 "))
-        Assert.Equal({"05.10", "45.123", "096.50", "-96.50"}, {LatitudeString("5.1"), LatitudeString("45.123"), LongtitudeString("96.5"), LongtitudeString("-96.5")})
+        Assert.Equal({"05.10", "45.123", "096.50", "-96.50"}, {LatitudeString("5.1"), LatitudeString("45.123"), LongitudeString("96.5"), LongitudeString("-96.5")})
     End Sub
 
     <Fact>

@@ -32,13 +32,8 @@ Public Class frmCliSel
 
     Private Sub cbxSt_Name_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxSt_Name.SelectedIndexChanged
         On Error GoTo RunError
-        Dim LeftOver, Temp(200), ChkStr() As String
-        Dim StrPlc As Integer
+        Dim LeftOver, ChkStr() As String
         ReDim ChkStr(7)
-
-        For StrPlc = 0 To 199
-            Temp(StrPlc) = "End"
-        Next StrPlc
 
         ' Takes the two-letter code at the end of an entry such as "Iowa - ia".
         LeftOver = Microsoft.VisualBasic.Right(Trim(cbxSt_Name.Text), 2)
@@ -77,11 +72,11 @@ Public Class frmCliSel
         ' "Iowa - ia" becomes "Iowa;ia", giving StateName "Iowa" and StateFolder "ia". The default
         ' "State Name" text has no " - ", so ChkStr(1) raises.
         ChkStr = Split(Replace(Trim(cbxSt_Name.Text), " - ", ";"), ";")
-        StateName = Trim((ChkStr(0)))
-        StateFolder = Trim((ChkStr(1)))
+        StateName = Trim(ChkStr(0))
+        StateFolder = Trim(ChkStr(1))
 
         ChkStr = Split(Replace(Trim(cbxStaList.Text), " - ", ";"), ";")
-        StationFile = Trim((ChkStr(1)))
+        StationFile = Trim(ChkStr(1))
         ' Pads the station number to six digits with one zero, e.g. "12345" becomes "012345"; a
         ' non-numeric value makes CInt raise and the handler ends the program.
         If CInt(StationFile) < 100000 Then
@@ -117,7 +112,7 @@ Public Class frmCliSel
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
         On Error GoTo RunError
         webpage = "explorer """ & GeoWEPPDir & "PRISM_Files\PrismHelp.htm"""
-        ret = Shell(webpage, 3)
+        Shell(webpage, AppWinStyle.MaximizedFocus)
 
         Exit Sub
         RunError:

@@ -16,7 +16,7 @@ Public Class frmPrismGrid
 	''' its own error code.
 	''' </summary>
 	Private Sub lblAPGrid1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblAPGrid1.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow - 1
 		PCols = PCols - 1
@@ -26,27 +26,27 @@ Public Class frmPrismGrid
 		Call ModLatLongValues (- 1, - 1)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECPG1", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblAPGrid2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblAPGrid2.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow - 1
 		Call RedoGrid(PRow, PCols)
 		Call ModLatLongValues(0, - 1)
         Call ReDoPrismInfo (PRow, PCols)
         Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECPG2", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 		
 	End Sub
 	
 	Private Sub lblAPGrid3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblAPGrid3.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow - 1
 		PCols = PCols + 1
@@ -54,40 +54,40 @@ L0:
 		Call ModLatLongValues (+ 1,- 1)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECPG3", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblAPGrid4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblAPGrid4.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PCols = PCols - 1
 		Call RedoGrid(PRow, PCols)
 		Call ModLatLongValues (- 1,0)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECPG4", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 		
 	End Sub
 	
 	Private Sub lblAPGrid6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblAPGrid6.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PCols = PCols + 1
 		Call RedoGrid(PRow, PCols)
 		Call ModLatLongValues (+ 1,0)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECPG6", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblAPGrid7_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblAPGrid7.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow + 1
 		PCols = PCols - 1
@@ -95,26 +95,26 @@ L0:
 		Call RedoGrid(PRow, PCols)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECPG7", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblAPGrid8_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblAPGrid8.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow + 1
 		Call RedoGrid(PRow, PCols)
 		Call ModLatLongValues(0, + 1)
         Call ReDoPrismInfo (PRow, PCols)
         Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECPG8", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblAPGrid9_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblAPGrid9.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow + 1
 		PCols = PCols + 1
@@ -122,14 +122,14 @@ L0:
 		Call ModLatLongValues (+ 1,+ 1)
         Call ReDoPrismInfo (PRow, PCols)
         Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECPG9", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 		
 	End Sub
 	
 	Private Sub lblEGrid1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblEGrid1.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow - 1
 		PCols = PCols - 1
@@ -137,26 +137,26 @@ L0:
 		Call ModLatLongValues(- 1, - 1)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECEG1", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblEGrid2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblEGrid2.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow - 1
 		Call RedoGrid(PRow, PCols)
 		Call ModLatLongValues (0, - 1)
         Call ReDoPrismInfo (PRow, PCols)
         Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECEG2", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblEGrid3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblEGrid3.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow - 1
 		PCols = PCols + 1
@@ -164,41 +164,41 @@ L0:
 		Call RedoGrid(PRow, PCols)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECEG3", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 		
 	End Sub
 	
 	Private Sub lblEGrid4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblEGrid4.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PCols = PCols - 1
 		Call RedoGrid(PRow, PCols)
 		Call ModLatLongValues (- 1, 0)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0:
+RunError:
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECEG4", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblEGrid6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblEGrid6.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PCols = PCols + 1
 		Call RedoGrid(PRow, PCols)
 		Call ModLatLongValues (+ 1,0)
         Call ReDoPrismInfo (PRow, PCols)
         Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECEG6", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 		
 	End Sub
 	
 	Private Sub lblEGrid7_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblEGrid7.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow + 1
 		PCols = PCols - 1
@@ -206,26 +206,26 @@ L0:
 		Call ModLatLongValues (- 1, + 1)
         Call ReDoPrismInfo (PRow, PCols)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECEG7", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblEGrid8_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblEGrid8.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow + 1
 		Call RedoGrid(PRow, PCols)
 		Call ModLatLongValues (0, + 1)
         Call ReDoPrismInfo (PRow, PCols)
         Exit Sub
-L0:
+RunError:
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECEG8", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub lblEGrid9_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lblEGrid9.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		PRow = PRow + 1
 		PCols = PCols + 1
@@ -233,7 +233,7 @@ L0:
 		Call ModLatLongValues (+ 1, + 1)
         Call ReDoPrismInfo (PRow, PCols)
         Exit Sub
-L0:
+RunError:
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECEG9", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
@@ -243,14 +243,14 @@ L0:
 	''' ExitPrism, but with no message.
 	''' </summary>
 	Private Sub cmdExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdExit.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		' Exit program.
         System.IO.File.Delete(ProjectDir & "NotDone.txt")
 
 		Call ExitPrism()
 		Exit Sub
-L0: 
+RunError: 
 		
 		Call ExitPrism()
 	End Sub
@@ -260,31 +260,28 @@ L0:
 	''' are.
 	''' </summary>
 	Private Sub cmdReturn_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdReturn.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		Me.Hide()
 		CliStation.Show()
 		
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECReturn", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
 	
 	Private Sub cmdHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdHelp.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
-		' Display a help file.
-		
-		On Error GoTo L0
 		' Display a help file.
 		
 		webpage = "explorer """ & GeoWEPPDir & "PRISM_Files\PrismHelp3.htm"""
 		' Opens the help page through explorer, maximized and focused, without waiting for it to
 		' close.
-		ret = Shell(webpage, AppWinStyle.MaximizedFocus, False)
+		Shell(webpage, AppWinStyle.MaximizedFocus, False)
 		Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECHelpPrism", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
@@ -294,7 +291,7 @@ L0:
 	''' label, into the climate editor. It also copies the PRISM latitude and longitude.
 	''' </summary>
 	Private Sub cmdAccept_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAccept.Click
-        On Error GoTo L0
+        On Error GoTo RunError
         
 		' fill in the text boxes in CliStation with the values from PRISM
 		If Mid(CliStation.lblMMP.Text, 1, 5) <> "PRISM" Then CliStation.lblMMP.Text = "PRISM " & CliStation.lblMMP.Text
@@ -324,7 +321,7 @@ L0:
 		Me.Hide()
 		CliStation.Show()
         Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECAcceptPrism", MsgBoxStyle.Critical, "Error")
 		Call ExitPrism()
 	End Sub
@@ -338,7 +335,7 @@ L0:
 	''' </summary>
 	Private Sub RedoGrid(ByVal TGridRow As Integer, ByVal TGridCol As Integer)
 		' this sub reads in new data if the grid has shifted
-		On Error GoTo L0
+		On Error GoTo RunError
 		Dim GridOver As Boolean
 		GridOver = False
 		If TGridRow = 0 Or TGridRow = 20 Then
@@ -403,7 +400,7 @@ L0:
 			
 		End If
         Exit Sub
-L0:
+RunError:
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECRedoGrid", MsgBoxStyle.Critical, "Error")
         Call ExitPrism()
 	End Sub
@@ -414,11 +411,11 @@ L0:
 	''' example, 40 deg 58 min 45 s moved one step north gives 60 min 75 s. That carries to 41 deg 1
 	''' min 15 s, which is 41.02 after rounding.
 	''' </summary>
-	Private Sub ModLatLongValues(ByVal LongChng As Integer, ByVal LatChang As Integer)
-        On Error GoTo L0
+	Private Sub ModLatLongValues(ByVal LongChange As Integer, ByVal LatChange As Integer)
+        On Error GoTo RunError
         
-		PrismLatMin = PrismLatMin + (- 2 * LatChang)
-		PrismLatSec = PrismLatSec + (- 30 * LatChang)
+		PrismLatMin = PrismLatMin + (- 2 * LatChange)
+		PrismLatSec = PrismLatSec + (- 30 * LatChange)
 		If PrismLatSec >= 60 Then
 			PrismLatSec = PrismLatSec - 60
 			PrismLatMin = PrismLatMin + 1
@@ -439,8 +436,8 @@ L0:
             PrismLatDeg = PrismLatDeg - 1
         End If
 
-		PrismLongMin = PrismLongMin + (2 * LongChng)
-		PrismLongSec = PrismLongSec + (30 * LongChng)
+		PrismLongMin = PrismLongMin + (2 * LongChange)
+		PrismLongSec = PrismLongSec + (30 * LongChange)
 		If PrismLongSec >= 60 Then
 			PrismLongSec = PrismLongSec - 60
 			PrismLongMin = PrismLongMin + 1
@@ -468,7 +465,7 @@ L0:
         PrismLat = FormatNumber(Round(PrismLat, 2), 2)
         
         Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. EClatLongValues", MsgBoxStyle.Critical, "Error")
         Call ExitPrism()
     End Sub
@@ -478,7 +475,7 @@ L0:
     ''' 3 x 3 blocks from that cell and the cells one step away on each side.
     ''' </summary>
     Public Sub ReDoPrismInfo(ByVal ReDoRow As Integer, ByVal ReDoCols As Integer)
-        On Error GoTo L0
+        On Error GoTo RunError
 
         Me.lblPMP1.Text = PrismJan(ReDoRow, ReDoCols)
         Me.lblPMP2.Text = PrismFeb(ReDoRow, ReDoCols)
@@ -521,7 +518,7 @@ L0:
         Me.lblPrismLocInfo.Text = "PRISM Location: " & PrismLat & " N " & Replace(PrismLong, "-", "") & " W and " & Me.lblEGrid5.Text & " ft elevation"
 
         Exit Sub
-L0: 
+RunError: 
         MsgBox("An Internal Error has occurred. Try PRISM again; if another error occured, please contact developers. ECReDoPrism", MsgBoxStyle.Critical, "Error")
         Call ExitPrism()
     End Sub

@@ -74,7 +74,7 @@ ECClearStaCli:
         ' The path is wrapped in quotes so a folder name with spaces reaches explorer as one
         ' argument.
         webpage = "explorer """ & GeoWEPPDir & "PRISM_Files\PrismHelp2.htm"""
-        ret = Shell(webpage, AppWinStyle.MaximizedFocus)
+        Shell(webpage, AppWinStyle.MaximizedFocus)
 
         Exit Sub
 ECHelpStaCli:

@@ -12,7 +12,7 @@ Partial Public Class frmStaCli
         ' Seeded from the button caption, so the InputBox offers the last percentage applied, "%"
         ' sign included. That sign is stripped again below.
         Dim CurrentPercent As String
-        Dim VerifyPercent As New Double
+        Dim VerifyPercent As Double
         Dim Count As Integer
         Dim TempMP(12) As String  ' Placeholder for mean precipitation variable
         Dim TempString As String                 ' Placeholder for changed variable
@@ -98,7 +98,7 @@ ErrorHandlerSub:
         On Error GoTo ErrorHandlerSub
 
         Dim CurrentPercent As String
-        Dim VerifyPercent As New Double
+        Dim VerifyPercent As Double
         Dim Count As Integer
         Dim TempP(12) As String
         Dim TempString As String
@@ -206,7 +206,7 @@ ErrorHandlerSub:
         Next
 
         Lines(1) = SetParValue(Lines(1), "LATT", LatitudeString(Format(CDbl(lblMLat.Text), "0.00")))
-        Lines(1) = SetParValue(Lines(1), "LONG", LongtitudeString(Format(-CDbl(lblMLong.Text), "0.00")))
+        Lines(1) = SetParValue(Lines(1), "LONG", LongitudeString(Format(-CDbl(lblMLong.Text), "0.00")))
         Lines(2) = SetParValue(Lines(2), "ELEVATION", Format(CDbl(lblMElev.Text), "0") & ".")
         For Count = 3 To Lines.Length - 1
             Select Case Trim(Mid(Lines(Count), 1, 8))

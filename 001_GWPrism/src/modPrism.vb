@@ -81,7 +81,6 @@ Module modPrism
     Public PrismLongSec As Integer
 
     Public webpage As String
-    Public ret As Boolean
 
     ''' <summary>
     ''' MeanP must hold at least 13 entries: 0 to 11 monthly, 12 annual. Non-numeric OutletLat or
@@ -113,7 +112,7 @@ Module modPrism
             Dim CellSize As Double = 0.041666666667
             Dim WestLong As Double = -126.020833333333
             Dim SouthLat As Double = 24.0625
-            Dim PLat, PLon As New Decimal
+            Dim PLat, PLon As Decimal
             Dim MaxLong, MaxLat As Double
             ' Holds Outlet lat/lon, then PRISM row/column
             PLat = CType(OutletLat, Double)
@@ -357,8 +356,8 @@ ErrorHandlerSub:
 
         On Error GoTo ErrorHandlerSub
 
-        Dim Count As New Integer
-        Dim Count2 As New Integer
+        Dim Count As Integer
+        Dim Count2 As Integer
 
         ' Isolated array from GRID is stored into array
         For Count = 0 To 20
@@ -715,7 +714,7 @@ ErrorHandlerSub:
     ''' <summary>
     ''' Same rules with three degree digits: "96.5" gives "096.50", while "-96.5" gives "-96.50".
     ''' </summary>
-    Public Function LongtitudeString(ByVal input As String) As String
+    Public Function LongitudeString(ByVal input As String) As String
         ' Creates a longitude's string, with at least three digits
         ' before and two after the decimal point.
 
