@@ -9,7 +9,7 @@ Module GWTaskManager
     ''' </summary>
     <STAThread()> Sub Main()
         On Error GoTo MainErr
-        Dim t As String
+        Dim TaskName As String
         Dim DirName As String, Command As String
         Dim Name As String, PointX As String, PointY As String, ReRun As String
         Dim csa As String, mscl As String
@@ -19,8 +19,8 @@ Module GWTaskManager
         Dim objReader As System.IO.StreamReader
         objReader = System.IO.File.OpenText(FilePath)
         Dim WorkingDir As String = objReader.ReadLine
-        t = objReader.ReadLine
-        Select Case t
+        TaskName = objReader.ReadLine
+        Select Case TaskName
             Case "RecreateNetwork"
                 csa = objReader.ReadLine
                 mscl = objReader.ReadLine
@@ -328,10 +328,9 @@ KRErr:
             my_file.WriteLine("@cls")
             my_file.Close()
             Do While bDone = False
-                Dim intR As Double
                 ' Shell does not wait; the loop below blocks until the batch has deleted
                 ' NotDone2.txt.
-                intR = Shell(strsource, AppWinStyle.Hide, False)
+                Shell(strsource, AppWinStyle.Hide, False)
                 OldPath = WorkingDir & "NotDone2.txt"
                 Do While System.IO.File.Exists(OldPath)
                     ' do nothing until file is deleted
@@ -372,8 +371,7 @@ KRErr:
             MyFile.WriteLine("@cls")
             MyFile.Close()
             Do While bDone = False
-                Dim intR As Double
-                intR = Shell(strsource, AppWinStyle.Hide, False)
+                Shell(strsource, AppWinStyle.Hide, False)
                 OldPath = WorkingDir & "NotDone2.txt"
                 Do While System.IO.File.Exists(OldPath)
                     ' do nothing until file is deleted
@@ -849,9 +847,8 @@ NTValERR:
         ObjectStream.WriteLine("@cls")
         ObjectStream.Close()
 
-        Dim intR As Double
         'This line calls the file to run
-        intR = Shell(strsource, AppWinStyle.Hide, False)
+        Shell(strsource, AppWinStyle.Hide, False)
 
         ' This is written after Shell returns, and the batch reaches GWTaskmanager.exe only after
         ' the model programs have run. ReRun is written as True or False, which matches the test
@@ -1196,8 +1193,7 @@ NTValERR:
         OStream.Close()
         ' The batch uses relative names, so the current directory is set to WorkingDir first.
         ChDir(WorkingDir)
-        Dim intR As Double
-        intR = Shell(strDest, AppWinStyle.NormalFocus, False)
+        Shell(strDest, AppWinStyle.NormalFocus, False)
         Exit Sub
 CNet2Err:
         MsgBox("An error has occured. Error code: CNet2Err", MsgBoxStyle.ApplicationModal + MsgBoxStyle.OKOnly, "GWTask Internal Error")
@@ -1209,17 +1205,17 @@ CNet2Err:
     ByVal UseEng As String)
 
         On Error GoTo CTValErr
-        Dim [Object] As System.IO.StreamWriter
-        Dim BufOld As Single, ChangeVal, ncols, nrows, ManVal, ManVal2, line, NewLine As Integer
+        Dim GridWriter As System.IO.StreamWriter
+        Dim BufOld As Single, ChangeVal, ncols, nrows, ManVal, ManVal2, Row, Col As Integer
         Dim nodata_val, Buf As Single
         Dim FromFile As System.IO.StreamReader = System.IO.File.OpenText(SourceFile)
         Dim Header(6) As String, Items As String()
         Dim HeadNum As String, GRID(,) As Single
 
         'Get Header Info
-        For line = 0 To 5
-            Header(line) = FromFile.ReadLine
-        Next line
+        For Row = 0 To 5
+            Header(Row) = FromFile.ReadLine
+        Next Row
         HeadNum = Header(0)
         HeadNum = Replace(HeadNum, "ncols", " ")
         HeadNum = Trim(HeadNum)
@@ -1242,30 +1238,30 @@ CNet2Err:
         'Populate the array with data from the GRID
         nrows -= 1
         ncols -= 1
-        For line = 0 To nrows
+        For Row = 0 To nrows
             HeadNum = FromFile.ReadLine
             HeadNum = Trim(HeadNum)
             Items = Split(HeadNum, " ")
-            For NewLine = 0 To ncols
-                GRID(line, NewLine) = CSng(Items(NewLine))
+            For Col = 0 To ncols
+                GRID(Row, Col) = CSng(Items(Col))
             Next
         Next
         ' nodata cells are left unscaled so they still equal nodata_val in the class tests below.
         ' Only the exact text "True" turns scaling on.
         If UseEng = "True" Then
-            For line = 0 To nrows
-                For NewLine = 0 To ncols
-                    If Not GRID(line, NewLine) = nodata_val Then
-                        GRID(line, NewLine) *= 0.466
+            For Row = 0 To nrows
+                For Col = 0 To ncols
+                    If Not GRID(Row, Col) = nodata_val Then
+                        GRID(Row, Col) *= 0.466
                     End If
-                Next NewLine
-            Next line
+                Next Col
+            Next Row
         End If
 
         FromFile.Close()
 
-        For line = 0 To nrows
-            For NewLine = 0 To ncols
+        For Row = 0 To nrows
+            For Col = 0 To ncols
                 ' Every test compares Buf, the value read before any change, so a class number
                 ' just written is never reclassified by a later test. Classes: below -T gives 1,
                 ' -T up to 0 gives 2, 0 to 0.25T gives 3, then 4, 5 and 6 in quarters up to T, 7
@@ -1273,57 +1269,57 @@ CNet2Err:
                 ' gives 1, -1 gives 2, 1.2 gives 5, 3 gives 7 and 9 gives 10. With T = 0,
                 ' negatives give 1, zero gives 3 and positives give 10. A nodata value below -T
                 ' fails every test and passes through unchanged.
-                Buf = GRID(line, NewLine)
+                Buf = GRID(Row, Col)
                 If Buf < ((-1 * TValue)) And Not Buf = nodata_val Then
-                    GRID(line, NewLine) = 1
+                    GRID(Row, Col) = 1
                 End If
                 If Buf < 0 And Buf >= (-1 * TValue) Then
-                    GRID(line, NewLine) = 2
+                    GRID(Row, Col) = 2
                 End If
                 If Buf >= 0 And Buf <= (0.25 * TValue) Then
-                    GRID(line, NewLine) = 3
+                    GRID(Row, Col) = 3
                 End If
                 If Buf > (0.25 * TValue) And Buf <= (0.5 * TValue) Then
-                    GRID(line, NewLine) = 4
+                    GRID(Row, Col) = 4
                 End If
                 If Buf > (0.5 * TValue) And Buf <= (0.75 * TValue) Then
-                    GRID(line, NewLine) = 5
+                    GRID(Row, Col) = 5
                 End If
                 If Buf > (0.75 * TValue) And Buf <= (TValue) Then
-                    GRID(line, NewLine) = 6
+                    GRID(Row, Col) = 6
                 End If
                 If Buf > (TValue) And Buf <= (2 * TValue) Then
-                    GRID(line, NewLine) = 7
+                    GRID(Row, Col) = 7
                 End If
                 If Buf > (2 * TValue) And Buf <= (3 * TValue) Then
-                    GRID(line, NewLine) = 8
+                    GRID(Row, Col) = 8
                 End If
                 If Buf > (3 * TValue) And Buf <= (4 * TValue) Then
-                    GRID(line, NewLine) = 9
+                    GRID(Row, Col) = 9
                 End If
                 If Buf > (4 * TValue) Then
-                    GRID(line, NewLine) = 10
+                    GRID(Row, Col) = 10
                 End If
-            Next NewLine
-        Next line
+            Next Col
+        Next Row
 
-        [Object] = System.IO.File.CreateText(DestFile)
+        GridWriter = System.IO.File.CreateText(DestFile)
 
         'Writes the Header Information
-        For line = 0 To 5
-            [Object].WriteLine(Header(line))
-        Next line
+        For Row = 0 To 5
+            GridWriter.WriteLine(Header(Row))
+        Next Row
 
         'Writes the Grid data
-        For line = 0 To nrows
+        For Row = 0 To nrows
             ' Each row is written with a space after every value, including the last.
             HeadNum = ""
-            For NewLine = 0 To ncols
-                HeadNum = HeadNum & GRID(line, NewLine) & " "
-            Next NewLine
-            [Object].WriteLine(HeadNum)
-        Next line
-        [Object].Close()
+            For Col = 0 To ncols
+                HeadNum = HeadNum & GRID(Row, Col) & " "
+            Next Col
+            GridWriter.WriteLine(HeadNum)
+        Next Row
+        GridWriter.Close()
 
         Exit Sub
 CTValErr:
@@ -1331,7 +1327,7 @@ CTValErr:
     End Sub
     Sub CorrectFlowCoord(ByVal OffsiteFile As String, ByVal OnsiteFile As String)
         On Error GoTo CFlowErr
-        Dim line As Integer, length As Integer, Header(), Yinfo, Xinfo As String
+        Dim line As Integer, LineCount As Integer, Lines(), Yinfo, Xinfo As String
         Dim objReader As System.IO.StreamReader = System.IO.File.OpenText(OffsiteFile)
         For line = 0 To 3
             Dim myinfo As String = objReader.ReadLine
@@ -1345,24 +1341,24 @@ CTValErr:
         objReader.Close()
         Yinfo = Replace(Yinfo, "nrows", "")
         Yinfo = Trim(Yinfo)
-        length = CInt(Yinfo) + 6
-        ReDim Header(length)
+        LineCount = CInt(Yinfo) + 6
+        ReDim Lines(LineCount)
 
         Dim ObjectStream1 As System.IO.StreamReader = System.IO.File.OpenText(OnsiteFile)
-        For line = 0 To length - 1
-            Header(line) = ObjectStream1.ReadLine
+        For line = 0 To LineCount - 1
+            Lines(line) = ObjectStream1.ReadLine
             If line = 3 Then
-                Header(line) = Xinfo
+                Lines(line) = Xinfo
             End If
         Next
         ObjectStream1.Close()
 
-        ' The reader is closed before the delete, and the file is rebuilt from Header.
+        ' The reader is closed before the delete, and the file is rebuilt from Lines.
         System.IO.File.Delete(OnsiteFile)
 
         Dim ObjectStream As System.IO.StreamWriter = System.IO.File.CreateText(OnsiteFile)
-        For line = 0 To length - 1
-            ObjectStream.WriteLine(Header(line))
+        For line = 0 To LineCount - 1
+            ObjectStream.WriteLine(Lines(line))
         Next
         ObjectStream.Close()
         Exit Sub
@@ -1474,8 +1470,7 @@ CFlowErr:
             outstream.WriteLine("exit")
             outstream.WriteLine("@cls")
             outstream.Close()
-            Dim intR As Double
-            intR = Shell(outfile, AppWinStyle.NormalFocus, False)
+            Shell(outfile, AppWinStyle.NormalFocus, False)
             Dim strpath As String = WorkingDir & "NotDone2.txt"
             ' Shell does not wait, so this loop blocks until the batch deletes NotDone2.txt.
             ' Nothing else ends the wait.
@@ -1605,11 +1600,11 @@ HInfoErr:
         On Error GoTo CkChanErr
         Dim i As Integer
         Dim FileHeader(6) As String
-        Dim sCellString(,) As String
-        Dim line As String, length As String
+        Dim FlowCodes(,) As String
+        Dim line As String, FlowLine As String
         Dim HotPoint() As String
         Dim NumRows As Integer, NumCols As Integer
-        Dim chanData(,) As String, Ew As String()
+        Dim chanData(,) As String, FlowItems As String()
         Dim numData As String
         Dim j As Integer, k As Integer, XL, YL As Double, h As Double
         Dim cellsz As Double, newXl As Double, newYL As Double
@@ -1647,7 +1642,7 @@ HInfoErr:
         line = Trim(line)
         cellsz = CDbl(line)
 
-        ReDim sCellString(NumRows, NumCols)
+        ReDim FlowCodes(NumRows, NumCols)
         ReDim chanData(NumRows, NumCols)
         ReDim HotPoint(NumCols)
 
@@ -1713,8 +1708,8 @@ HInfoErr:
 
 
         ' A value of 1 on NETFUL marks a channel cell.
-        Dim strCode As Integer = CInt(chanData(rowIndex, colindex))
-        If strCode = 1 Then
+        Dim NetworkCode As Integer = CInt(chanData(rowIndex, colindex))
+        If NetworkCode = 1 Then
             'check center cell for 1.  Then check around and find the flow network
             Dim CurGridFile2 As String = WorkingDir & "flovec.arc"
             Dim objCurrentFile2 As System.IO.StreamReader = System.IO.File.OpenText(CurGridFile2)
@@ -1723,21 +1718,21 @@ HInfoErr:
                 objCurrentFile2.ReadLine()
             Next i
             For j = 0 To NumRows
-                length = objCurrentFile2.ReadLine
-                length = Trim(length)
-                length = Replace(length, "          ", " ")
-                length = Replace(length, "         ", " ")
-                length = Replace(length, "        ", " ")
-                length = Replace(length, "       ", " ")
-                length = Replace(length, "      ", " ")
-                length = Replace(length, "     ", " ")
-                length = Replace(length, "    ", " ")
-                length = Replace(length, "   ", " ")
-                length = Replace(length, "  ", " ")
+                FlowLine = objCurrentFile2.ReadLine
+                FlowLine = Trim(FlowLine)
+                FlowLine = Replace(FlowLine, "          ", " ")
+                FlowLine = Replace(FlowLine, "         ", " ")
+                FlowLine = Replace(FlowLine, "        ", " ")
+                FlowLine = Replace(FlowLine, "       ", " ")
+                FlowLine = Replace(FlowLine, "      ", " ")
+                FlowLine = Replace(FlowLine, "     ", " ")
+                FlowLine = Replace(FlowLine, "    ", " ")
+                FlowLine = Replace(FlowLine, "   ", " ")
+                FlowLine = Replace(FlowLine, "  ", " ")
 
-                Ew = Split(length, " ")
+                FlowItems = Split(FlowLine, " ")
                 For k = 0 To NumCols
-                    sCellString(j, k) = Ew(k)
+                    FlowCodes(j, k) = FlowItems(k)
                 Next k
             Next j
             objCurrentFile2.Close()
@@ -1747,35 +1742,35 @@ HInfoErr:
 
             ' Counts channel neighbours whose flow code points at this cell, using the same
             ' code-to-direction pairing as CreateNeighborhood.
-            If sCellString(rowIndex - 1, colindex - 1) = "9" And chanData(rowIndex - 1, colindex - 1) = "1" Then
+            If FlowCodes(rowIndex - 1, colindex - 1) = "9" And chanData(rowIndex - 1, colindex - 1) = "1" Then
                 v += 1
             End If
 
-            If sCellString(rowIndex - 1, colindex) = "8" And chanData(rowIndex - 1, colindex) = "1" Then
+            If FlowCodes(rowIndex - 1, colindex) = "8" And chanData(rowIndex - 1, colindex) = "1" Then
                 v += 1
             End If
 
-            If sCellString(rowIndex - 1, colindex + 1) = "7" And chanData(rowIndex - 1, colindex + 1) = "1" Then
+            If FlowCodes(rowIndex - 1, colindex + 1) = "7" And chanData(rowIndex - 1, colindex + 1) = "1" Then
                 v += 1
             End If
 
-            If sCellString(rowIndex, colindex - 1) = "6" And chanData(rowIndex, colindex - 1) = "1" Then
+            If FlowCodes(rowIndex, colindex - 1) = "6" And chanData(rowIndex, colindex - 1) = "1" Then
                 v += 1
             End If
 
-            If sCellString(rowIndex, colindex + 1) = "4" And chanData(rowIndex, colindex + 1) = "1" Then
+            If FlowCodes(rowIndex, colindex + 1) = "4" And chanData(rowIndex, colindex + 1) = "1" Then
                 v += 1
             End If
 
-            If sCellString(rowIndex + 1, colindex - 1) = "3" And chanData(rowIndex + 1, colindex - 1) = "1" Then
+            If FlowCodes(rowIndex + 1, colindex - 1) = "3" And chanData(rowIndex + 1, colindex - 1) = "1" Then
                 v += 1
             End If
 
-            If sCellString(rowIndex + 1, colindex) = "2" And chanData(rowIndex + 1, colindex) = "1" Then
+            If FlowCodes(rowIndex + 1, colindex) = "2" And chanData(rowIndex + 1, colindex) = "1" Then
                 v += 1
             End If
 
-            If sCellString(rowIndex + 1, colindex + 1) = "1" And chanData(rowIndex + 1, colindex + 1) = "1" Then
+            If FlowCodes(rowIndex + 1, colindex + 1) = "1" And chanData(rowIndex + 1, colindex + 1) = "1" Then
                 v += 1
             End If
 
@@ -1814,28 +1809,28 @@ CkChanErr:
         Dim a As Integer, b As Integer, i As Integer, j As Integer, col As Integer, rw As Integer
         Dim tt As Integer, uu As Integer, x As Integer
         Dim stream As String, str As String, path As String
-        Dim objStreamW As System.IO.StreamWriter, sortStr As Integer
+        Dim objStreamW As System.IO.StreamWriter, CellCount As Integer
         Dim BatFile As String, objStrWriter As System.IO.StreamWriter, pnt2 As String
         Dim Down As Integer
-        Dim objFileIO As System.IO.StreamReader, UpslopeArea(,) As Integer
+        Dim objFileIO As System.IO.StreamReader, Network(,) As Integer
         Dim objFromFile As System.IO.StreamReader, SubBasin(,) As Integer
         Dim objReader As System.IO.StreamReader, sFileHeader() As String
-        Dim WEPPFlowVecNum As Integer, strDest As String, objFileR As System.IO.StreamReader, Valus() As Decimal
-        Dim pntsbasin(,) As Integer, pntwaterS(,) As Integer, SBKeep(,) As Decimal
+        Dim PrevFlowVecNum As Integer, strDest As String, objFileR As System.IO.StreamReader, Valus() As Decimal
+        Dim Boundary(,) As Integer, FlowVectors(,) As Integer, sbctTAB(,) As Decimal
         Dim netwTAB(,) As Decimal
-        Dim ncols As Integer, nrows As Integer, sbctKeep(,) As Decimal, sbctkeep2(,) As Integer, DecDown As Decimal
+        Dim ncols As Integer, nrows As Integer, Elevation(,) As Decimal, UpslopeArea(,) As Integer, DecDown As Decimal
         Dim objReaderd As System.IO.StreamReader
         Dim StepStraight As Decimal, StepDiagonal As Decimal, StepMixed As Decimal, StepSameParity As Decimal, StepLength As Decimal
         Dim ChannelCount As Integer, tmpExist As Boolean
         Dim useGRID(,) As Integer
-        Dim linebuf() As Integer
-        Dim str1(29) As String, str2(19) As String
-        Dim str3() As String, str4() As String
+        Dim CellCounts() As Integer
+        Dim SbctHeader(29) As String, SbctTrailer(19) As String
+        Dim NetwHeader() As String, NetwTrailer() As String
         Dim RowNum As Decimal, ColNum As Decimal
         Dim FromRow As Integer, FromCol As Integer, ToRow As Integer, ToCol As Integer
         Dim FlowVecNum As Integer, FlowParity As Integer, PrevParity As Integer
         Dim Type1Count As Integer, Type2Count As Integer, Type3Count As Integer, HillID As Integer, CellValue As Integer
-        Dim Z As String
+        Dim TableLine As String
         Dim objSBCT As System.IO.StreamWriter, objFileIOw As System.IO.StreamWriter
 
         WaterShedLayer = WorkingDir & "copySUBWTA.arc"
@@ -1855,65 +1850,65 @@ CkChanErr:
 
         Dim filepath As String = WorkingDir & "NETFUL.arc" 'Import Network layer
         objFileIO = System.IO.File.OpenText(filepath)
-        ReDim UpslopeArea(nrows, ncols)
-        CopyGRID(UpslopeArea, objFileIO, True)
+        ReDim Network(nrows, ncols)
+        CopyGRID(Network, objFileIO, True)
         objFileIO.Close()
 
 
         Dim flovec As String = WorkingDir & "FLOVEC.arc"
         Dim objFlowReader As System.IO.StreamReader = System.IO.File.OpenText(flovec)
-        ReDim pntwaterS(nrows, ncols)
-        CopyGRID(pntwaterS, objFlowReader, True)
+        ReDim FlowVectors(nrows, ncols)
+        CopyGRID(FlowVectors, objFlowReader, True)
         objFlowReader.Close()
 
         filepath = WorkingDir & "BOUND.arc"
         objReader = System.IO.File.OpenText(filepath)
-        ReDim pntsbasin(nrows, ncols)
-        CopyGRID(pntsbasin, objReader, True)
+        ReDim Boundary(nrows, ncols)
+        CopyGRID(Boundary, objReader, True)
         objReader.Close()
 
 
         filepath = WorkingDir & "INELEV.arc"
         Dim objFIO As System.IO.StreamReader = System.IO.File.OpenText(filepath)
-        ReDim sbctKeep(nrows, ncols)
-        CopyDecGRID(sbctKeep, objFIO, True)
+        ReDim Elevation(nrows, ncols)
+        CopyDecGRID(Elevation, objFIO, True)
         objFIO.Close()
 
 
         filepath = WorkingDir & "UPAREA.arc"
         Dim objFIO1 As System.IO.StreamReader = System.IO.File.OpenText(filepath)
-        ReDim sbctkeep2(nrows, ncols)
-        CopyGRID(sbctkeep2, objFIO1, True)
+        ReDim UpslopeArea(nrows, ncols)
+        CopyGRID(UpslopeArea, objFIO1, True)
         objFIO1.Close()
 
 
-        ' The count starts at 1 so SBKeep and netwTAB get a row for the -1 terminator line. Each
+        ' The count starts at 1 so sbctTAB and netwTAB get a row for the -1 terminator line. Each
         ' cell that lies on NETFUL and inside BOUND adds one more row.
         ChannelCount = 1
 
         For i = 0 To nrows
             For j = 0 To ncols
-                If pntsbasin(i, j) = 1 And UpslopeArea(i, j) = 1 Then
+                If Boundary(i, j) = 1 And Network(i, j) = 1 Then
                     ChannelCount = ChannelCount + 1
                 End If
             Next
         Next
 
-        ReDim SBKeep(ChannelCount, 8)
+        ReDim sbctTAB(ChannelCount, 8)
 
         stream = WorkingDir & "copySBCT.TAB"
         path = WorkingDir & "SBCT.TAB"
         FileCopy(path, stream)
         objReaderd = System.IO.File.OpenText(path)
 
-        ReDim linebuf(ChannelCount)
+        ReDim CellCounts(ChannelCount)
         ReDim Valus(8)
 
         ' The first 29 lines of SBCT.TAB are kept and written back unchanged. 19 trailer lines
         ' follow the terminator row.
         For a = 0 To 28
             str = objReaderd.ReadLine()
-            str1(a) = str
+            SbctHeader(a) = str
         Next a
 
         a = 0
@@ -1923,23 +1918,23 @@ CkChanErr:
             str = objReaderd.ReadLine()
             Valus = GetDecValues(str)
             ' Column 6 of each SBCT.TAB data row is its cell count, and -1 marks the last row. The
-            ' row is stored that many times, so SBKeep ends with one row per channel cell.
-            ' Example: a row with 3 in column 6 becomes three rows. linebuf keeps the counts so
+            ' row is stored that many times, so sbctTAB ends with one row per channel cell.
+            ' Example: a row with 3 in column 6 becomes three rows. CellCounts keeps the counts so
             ' NETW.TAB can be expanded the same way.
-            linebuf(b) = CInt(Valus(6))
-            If linebuf(b) = -1 Then
-                sortStr = 1
+            CellCounts(b) = CInt(Valus(6))
+            If CellCounts(b) = -1 Then
+                CellCount = 1
                 tmpExist = False
             Else
-                sortStr = linebuf(b)
+                CellCount = CellCounts(b)
             End If
-            For rw = 1 To sortStr
+            For rw = 1 To CellCount
                 For col = 0 To 7
-                    SBKeep(a, col) = Valus(col)
+                    sbctTAB(a, col) = Valus(col)
                     ' On the copies after the first, rows whose column 1 is 1 get -1 in column 3.
                     ' That marker later stops the type-1 count being stored there.
-                    If Not rw = 1 And SBKeep(a, 1) = 1 Then
-                        SBKeep(a, 3) = -1
+                    If Not rw = 1 And sbctTAB(a, 1) = 1 Then
+                        sbctTAB(a, 3) = -1
                     End If
                 Next col
                 a += 1
@@ -1949,7 +1944,7 @@ CkChanErr:
 
         For a = 0 To 18
             str = objReaderd.ReadLine()
-            str2(a) = str
+            SbctTrailer(a) = str
         Next a
 
         objReaderd.Close()
@@ -1957,9 +1952,9 @@ CkChanErr:
         For a = 0 To (ChannelCount - 1)
             ' Renumbering runs over every expanded row. Column 6 becomes 1 because each row now
             ' stands for one cell, and the terminator keeps -1.
-            SBKeep(a, 0) = a + 1
-            If Not SBKeep(a, 6) = -1 Then
-                SBKeep(a, 6) = 1
+            sbctTAB(a, 0) = a + 1
+            If Not sbctTAB(a, 6) = -1 Then
+                sbctTAB(a, 6) = 1
             End If
         Next a
 
@@ -1969,15 +1964,15 @@ CkChanErr:
         FileCopy(path, stream)
         objFileR = System.IO.File.OpenText(path)
 
-        ReDim str3(27)
+        ReDim NetwHeader(27)
         ReDim netwTAB(ChannelCount, 24)
-        ReDim str4(45)
+        ReDim NetwTrailer(45)
         ReDim Valus(24)
 
         ' NETW.TAB has 27 header lines and 45 trailer lines, which are kept for the rewrite.
         For a = 0 To 26
             str = objFileR.ReadLine()
-            str3(a) = str
+            NetwHeader(a) = str
         Next a
 
         a = 0
@@ -1988,12 +1983,12 @@ CkChanErr:
             Valus = GetDecValues(str)
             ' The counts come from SBCT.TAB, not from NETW.TAB itself, so both tables must list
             ' the same channels in the same order.
-            sortStr = linebuf(b)
-            If sortStr = -1 Then
-                sortStr = 1
+            CellCount = CellCounts(b)
+            If CellCount = -1 Then
+                CellCount = 1
                 tmpExist = False
             End If
-            For rw = 1 To sortStr
+            For rw = 1 To CellCount
                 For col = 0 To 23
                     netwTAB(a, col) = Valus(col)
                 Next col
@@ -2004,7 +1999,7 @@ CkChanErr:
 
         For a = 0 To 44
             str = objFileR.ReadLine()
-            str4(a) = str
+            NetwTrailer(a) = str
         Next a
 
         objFileR.Close()
@@ -2016,13 +2011,13 @@ CkChanErr:
         For a = 0 To (ChannelCount - 1)
             ' Any column-2 value other than 1 is replaced by a number counting down from
             ' ChannelCount by row position.
-            If Not SBKeep(a, 2) = 1 Then
-                SBKeep(a, 2) = ChannelCount - a
+            If Not sbctTAB(a, 2) = 1 Then
+                sbctTAB(a, 2) = ChannelCount - a
             End If
         Next a
 
         For a = 0 To (ChannelCount - 1)
-            netwTAB(a, 15) = SBKeep(a, 2)
+            netwTAB(a, 15) = sbctTAB(a, 2)
         Next a
 
         'Follow the flow vectors to find the next cell of each channel cell
@@ -2030,22 +2025,22 @@ CkChanErr:
         b = 0
         tmpExist = True
         Do While tmpExist = True
-            If Not linebuf(b) = -1 Then
-                sortStr = linebuf(b)
-                For rw = 1 To sortStr
+            If Not CellCounts(b) = -1 Then
+                CellCount = CellCounts(b)
+                For rw = 1 To CellCount
                     ' Columns 2 and 3 hold the 1-based row and column of the cell. Columns 4 and 5
                     ' copy them, and columns 6 and 7 receive the cell it drains to.
                     RowNum = netwTAB(a, 2)
                     ColNum = netwTAB(a, 3)
                     netwTAB(a, 4) = netwTAB(a, 2)
                     netwTAB(a, 5) = netwTAB(a, 3)
-                    If Not rw = linebuf(b) Then
+                    If Not rw = CellCounts(b) Then
                         ' Flow codes in array terms, where the row index grows downward: 1
                         ' up-left, 2 up, 3 up-right, 4 left, 6 right, 7 down-left, 8 down, 9
                         ' down-right. The last cell of a channel is skipped and keeps its
                         ' downstream cell from the table. Any other code leaves columns 6 and 7 as
                         ' read.
-                        Select Case pntwaterS(CInt(RowNum - 1), CInt(ColNum - 1))
+                        Select Case FlowVectors(CInt(RowNum - 1), CInt(ColNum - 1))
                             Case 1
                                 netwTAB(a, 6) = RowNum - 1
                                 netwTAB(a, 7) = ColNum - 1
@@ -2095,11 +2090,11 @@ CkChanErr:
             ToCol = CInt(netwTAB(a, 7) - 1)
             ' Columns 9 and 10 take INELEV at the from and to cells. Columns 11 and 12 take UPAREA
             ' at the from cell, and column 13 takes UPAREA at the to cell.
-            netwTAB(a, 9) = sbctKeep(FromRow, FromCol)
-            netwTAB(a, 10) = sbctKeep(ToRow, ToCol)
-            netwTAB(a, 11) = sbctkeep2(FromRow, FromCol)
+            netwTAB(a, 9) = Elevation(FromRow, FromCol)
+            netwTAB(a, 10) = Elevation(ToRow, ToCol)
+            netwTAB(a, 11) = UpslopeArea(FromRow, FromCol)
             netwTAB(a, 12) = netwTAB(a, 11)
-            netwTAB(a, 13) = sbctkeep2(ToRow, ToCol)
+            netwTAB(a, 13) = UpslopeArea(ToRow, ToCol)
         Next a
 
         ' These are step lengths in cell units between consecutive channel cells. Even flow codes
@@ -2117,20 +2112,20 @@ CkChanErr:
             ' and the first cell gets the remainder. This keeps the channel's column-8 total as
             ' read. Example: 5.0 on a three-cell channel with steps 1.0 and 1.41 leaves 2.59 on
             ' the first cell.
-            If linebuf(b) > 1 Then
+            If CellCounts(b) > 1 Then
                 DecDown = netwTAB(a, 8)
                 Down = a
-                For rw = 2 To linebuf(b)
+                For rw = 2 To CellCounts(b)
                     FromRow = CInt(netwTAB(a, 2)) - 1
                     FromCol = CInt(netwTAB(a, 3)) - 1
-                    WEPPFlowVecNum = pntwaterS(FromRow, FromCol)
+                    PrevFlowVecNum = FlowVectors(FromRow, FromCol)
                     a += 1
                     FromRow = CInt(netwTAB(a, 2)) - 1
                     FromCol = CInt(netwTAB(a, 3)) - 1
-                    FlowVecNum = pntwaterS(FromRow, FromCol)
+                    FlowVecNum = FlowVectors(FromRow, FromCol)
                     FlowParity = FlowVecNum Mod 2
-                    PrevParity = WEPPFlowVecNum Mod 2
-                    If FlowVecNum = WEPPFlowVecNum Then
+                    PrevParity = PrevFlowVecNum Mod 2
+                    If FlowVecNum = PrevFlowVecNum Then
                         If FlowParity = 0 Then
                             StepLength = StepStraight
                         Else
@@ -2154,7 +2149,7 @@ CkChanErr:
             End If
             ' The terminator row ends the walk; otherwise a steps past this channel's last cell to
             ' the next channel's first row.
-            If linebuf(b) = -1 Then
+            If CellCounts(b) = -1 Then
                 tmpExist = False
             Else
                 b += 1
@@ -2169,17 +2164,17 @@ CkChanErr:
         For a = 0 To ChannelCount - 2
             FromRow = CInt(netwTAB(a, 2)) - 1
             FromCol = CInt(netwTAB(a, 3)) - 1
-            ' Each channel cell gets its SBKeep column-2 number times ten, which leaves the last
+            ' Each channel cell gets its sbctTAB column-2 number times ten, which leaves the last
             ' digit free for the cell type: number 7 becomes 70. ChannelCount counts one row for
             ' the terminator, so stopping at ChannelCount - 2 skips that row.
-            useGRID(FromRow, FromCol) = CInt(SBKeep(a, 2)) * 10
+            useGRID(FromRow, FromCol) = CInt(sbctTAB(a, 2)) * 10
         Next a
 
-        CreateFlowCatchment(useGRID, pntwaterS, UpslopeArea, pntsbasin, nrows, ncols)
+        CreateFlowCatchment(useGRID, FlowVectors, Network, Boundary, nrows, ncols)
 
         For tt = 0 To nrows
             For uu = 0 To ncols
-                If pntsbasin(tt, uu) = 1 Then
+                If Boundary(tt, uu) = 1 Then
                     ' Mod binds tighter than +, so only the last digit of the original subwta
                     ' value is added to the channel label. Example: label 70 plus original 53
                     ' gives 73. Cells whose original value ends in 4 keep that 4, the digit the
@@ -2194,7 +2189,7 @@ CkChanErr:
             Type1Count = 0
             Type2Count = 0
             Type3Count = 0
-            HillID = CInt(SBKeep(a, 2)) * 10
+            HillID = CInt(sbctTAB(a, 2)) * 10
             For tt = 0 To nrows
                 For x = 0 To ncols
                     CellValue = useGRID(tt, x)
@@ -2212,15 +2207,15 @@ CkChanErr:
                 Next x
             Next tt
             netwTAB(a, 14) = 1 + Type2Count + Type3Count
-            SBKeep(a, 4) = Type3Count
-            SBKeep(a, 5) = Type2Count
+            sbctTAB(a, 4) = Type3Count
+            sbctTAB(a, 5) = Type2Count
             ' Rows marked -1 in column 3 keep that marker, and their column 7 leaves out type-1
             ' cells.
-            If Not SBKeep(a, 3) = -1 Then
-                SBKeep(a, 3) = Type1Count
-                SBKeep(a, 7) = Type1Count + Type3Count + Type2Count + 1
+            If Not sbctTAB(a, 3) = -1 Then
+                sbctTAB(a, 3) = Type1Count
+                sbctTAB(a, 7) = Type1Count + Type3Count + Type2Count + 1
             Else
-                SBKeep(a, 7) = Type3Count + Type2Count + 1
+                sbctTAB(a, 7) = Type3Count + Type2Count + 1
             End If
         Next a
 
@@ -2229,21 +2224,21 @@ CkChanErr:
         objSBCT = System.IO.File.CreateText(stream)
         ' Header, one line per expanded row, then trailer: the same layout as read above.
         For i = 0 To 28
-            Z = str1(i)
-            objSBCT.WriteLine(Z)
+            TableLine = SbctHeader(i)
+            objSBCT.WriteLine(TableLine)
         Next i
 
         For a = 0 To (ChannelCount - 1)
-            Z = ""
+            TableLine = ""
             For b = 0 To 7
-                Z = Z & " " & CStr(SBKeep(a, b))
+                TableLine = TableLine & " " & CStr(sbctTAB(a, b))
             Next b
-            objSBCT.WriteLine(Z)
+            objSBCT.WriteLine(TableLine)
         Next a
 
         For i = 0 To 18
-            Z = str2(i)
-            objSBCT.WriteLine(Z)
+            TableLine = SbctTrailer(i)
+            objSBCT.WriteLine(TableLine)
         Next i
         objSBCT.Close()
 
@@ -2251,24 +2246,24 @@ CkChanErr:
         objFileIOw = System.IO.File.CreateText(stream)
 
         For i = 0 To 26
-            Z = str3(i)
-            objFileIOw.WriteLine(Z)
+            TableLine = NetwHeader(i)
+            objFileIOw.WriteLine(TableLine)
         Next i
 
         For a = 0 To (ChannelCount - 1)
-            Z = ""
+            TableLine = ""
             For b = 0 To 23
-                Z = Z & " " & CStr(netwTAB(a, b))
+                TableLine = TableLine & " " & CStr(netwTAB(a, b))
                 If b = 22 Or b = 23 Then
-                    Z += ".000"
+                    TableLine += ".000"
                 End If
             Next b
-            objFileIOw.WriteLine(Z)
+            objFileIOw.WriteLine(TableLine)
         Next a
 
         For i = 0 To 44
-            Z = str4(i)
-            objFileIOw.WriteLine(Z)
+            TableLine = NetwTrailer(i)
+            objFileIOw.WriteLine(TableLine)
         Next i
         objFileIOw.Close()
 
@@ -2290,9 +2285,8 @@ CkChanErr:
         objStrWriter.WriteLine("@cls")
         objStrWriter.Close()
 
-        Dim intR As Double
         ' Shell does not wait, so this routine returns while the copy may still be running.
-        intR = Shell(BatFile, AppWinStyle.Hide, False)
+        Shell(BatFile, AppWinStyle.Hide, False)
     End Sub
     ''' <summary>
     ''' Runs of up to ten spaces are collapsed into one comma, longest first. Decimal keeps table
