@@ -13,7 +13,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub frmReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' A missing Reports folder makes GetFiles fail and land at LdRErr, leaving the list empty.
         On Error GoTo LdRErr
@@ -64,7 +64,7 @@ LdRErr:
 
         If lstbxReports.SelectedItem <> Nothing Then 'if an item has been selected then
             ' Copy before removing, because removing the item clears SelectedItem.
-            lstbxDisplay.Items.Add((lstbxReports.SelectedItem)) 'copy it to the new listbox
+            lstbxDisplay.Items.Add(lstbxReports.SelectedItem) 'copy it to the new listbox
             lstbxReports.Items.Remove(lstbxReports.SelectedItem) 'pull it from the other
         End If
 
@@ -81,7 +81,7 @@ AddErr:
 
         If lstbxDisplay.SelectedItem <> Nothing Then
             ' Same order as cmdAdd: add first, since the removal clears the selection.
-            lstbxReports.Items.Add((lstbxDisplay.SelectedItem))
+            lstbxReports.Items.Add(lstbxDisplay.SelectedItem)
             lstbxDisplay.Items.Remove(lstbxDisplay.SelectedItem)
         End If
 
@@ -117,7 +117,6 @@ ExitErr:
         Dim intShow As Integer
         Dim intMax As Integer
         Dim strShow As String
-        Dim bName As Boolean
 
         intMax = lstbxDisplay.Items.Count()
 
@@ -126,7 +125,7 @@ ExitErr:
         For intShow = 0 To intMax - 1
             strShow = lstbxDisplay.Items(intShow)
             strShow = CurDir() & "\Reports\" & strShow & ".txt"
-            bName = Shell("notepad.exe " & strShow, 1)
+            Shell("notepad.exe " & strShow, AppWinStyle.NormalFocus)
         Next
 
         End
@@ -151,7 +150,6 @@ SRErr:
 
         Dim intLoop As Integer
         Dim intMax As Integer
-        Dim bName As Boolean
         Dim Dlg As New OpenFileDialog
 
         ' Show all Text files.
@@ -172,7 +170,7 @@ SRErr:
         ' array and opens nothing.
         If filenames.Length <> Nothing Then 'checks some sort of file name is going to be passed to shell command
             For intLoop = 0 To filenames.Length - 1
-                bName = Shell("notepad.exe " & filenames(intLoop), 1)
+                Shell("notepad.exe " & filenames(intLoop), AppWinStyle.NormalFocus)
             Next
         End If
 
