@@ -8,7 +8,7 @@ Module GWMeat
     ''' Deletes thePath and everything in it, subfolders included, then recreates it empty.
     ''' </summary>
     Public Sub PrepDir(ByVal thePath As String)
-        On Error GoTo L0
+        On Error GoTo ErrHand
         Dim PDir As System.IO.DirectoryInfo
         PDir = New IO.DirectoryInfo(thePath)
         If PDir.Exists Then
@@ -22,7 +22,7 @@ Module GWMeat
         'Path should now be cleanly re-created.
 
         Exit Sub
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: PDirErr", 0, "AGW Internal Error")
     End Sub
 #End Region
@@ -33,23 +33,23 @@ L0:
     ''' overwritten. destPath must already exist, or CopyTo fails and the message below is shown.
     ''' </summary>
     Public Sub CopyDirectory(ByVal sourcePath As String, ByVal destPath As String)
-        On Error GoTo L0
-        Dim Target As System.IO.DirectoryInfo = New IO.DirectoryInfo(sourcePath)
-        Dim Destin As System.IO.DirectoryInfo = New IO.DirectoryInfo(destPath)
+        On Error GoTo ErrHand
+        Dim Source As System.IO.DirectoryInfo = New IO.DirectoryInfo(sourcePath)
+        Dim Dest As System.IO.DirectoryInfo = New IO.DirectoryInfo(destPath)
         'Copy the contents of a directory (All files there within, non-recursive
-        For Each File As System.IO.FileInfo In Target.GetFiles
-            File.CopyTo(System.IO.Path.Combine(Destin.FullName, File.Name), True)
+        For Each File As System.IO.FileInfo In Source.GetFiles
+            File.CopyTo(System.IO.Path.Combine(Dest.FullName, File.Name), True)
         Next
         'File copy method should now be complete!
         Exit Sub
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: CDirErr", 0, "AGW Internal Error")
     End Sub
 #End Region
 
 #Region "Create Command 2 File"
     Public Sub CreateCMD2TXT(ByVal WorkingDir As String, ByVal WEPPDir As String)
-        On Error GoTo L0
+        On Error GoTo ErrHand
         Dim wFile As IO.StreamWriter
         'Create and write all of cmd2.txt
         wFile = IO.File.CreateText(WorkingDir & "cmd2.txt")
@@ -73,7 +73,7 @@ L0:
         wFile.Close()
 
         Exit Sub
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: CMD2Err", 0, "AGW Internal Error")
     End Sub
 
@@ -85,7 +85,7 @@ L0:
     ''' must end with a path separator.
     ''' </summary>
     Public Sub CreateNetwork(ByVal WorkingDir As String, ByVal csa As String, ByVal mscl As String)
-        On Error GoTo L0
+        On Error GoTo ErrHand
         Dim thisString As String
         'Build the Minimum Source Channel and CSA inp file
         thisString = "    1         " & csa & "                             " & mscl
@@ -117,15 +117,13 @@ L0:
         outstream.WriteLine("@cls")
         outstream.Close()
 
-        Dim worked As Boolean
         ' The batch inherits this process's current directory, so relative names such as one.inp
         ' and netful.asc resolve in WorkingDir.
         ChDir(WorkingDir)
-        ' Shell returns the process ID without waiting, so this sub returns while the batch may
-        ' still be running. The nonzero ID converts to True.
-        worked = Shell(targetfile, AppWinStyle.Hide)
+        ' Shell does not wait, so this sub returns while the batch may still be running.
+        Shell(targetfile, AppWinStyle.Hide)
         Exit Sub
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: CNetErr", , "AGW Internal Error")
     End Sub
 #End Region
@@ -136,7 +134,7 @@ L0:
     ''' WorkingDir must end with a path separator.
     ''' </summary>
     Sub CreateTMPDEM1DAT(ByVal WorkingDir As String)
-        On Error GoTo L0
+        On Error GoTo ErrHand
         '***************Build Temp DEM*****************
         Dim tmpString, NoDataValueString, ColumnString, RowString As String
         Dim Values() As String
@@ -381,7 +379,7 @@ L0:
         Next
         deststream.Close()
         Exit Sub
-L0:
+ErrHand:
         If Not sourcestream Is Nothing Then sourcestream.Close()
         MsgBox("An error has occurred. CODE TEMPDEM1.", 0, "Temp DEM Creation Error")
     End Sub
@@ -389,22 +387,22 @@ L0:
 
 #Region "Create DirInfo.txt"
     Public Sub CreateDirInfo(ByVal ThisDir As String)
-        On Error GoTo L0
+        On Error GoTo ErrHand
         MsgBox("You will need to provide some directory information.", , "No Directory Information Found")
         Dim ArcDir As String
         Dim MsgStr As String
         Dim DefRes As String
         Dim WEPPDir As String
         Dim Destination As IO.StreamWriter
-        Dim Target As String
+        Dim Title As String
         MsgStr = "Provide the directory pathname where ArcMap is stored."
-        Target = "ArcGIS/ArcMap Directory"
+        Title = "ArcGIS/ArcMap Directory"
         DefRes = "C:\Program Files\ArcGIS"
-        ArcDir = InputBox(MsgStr, Target, DefRes)
+        ArcDir = InputBox(MsgStr, Title, DefRes)
         MsgStr = "Provide the directory pathname where WEPP is stored."
-        Target = "WEPP Directory"
+        Title = "WEPP Directory"
         DefRes = "C:\Program Files\USDA-ARS\WEPP"
-        WEPPDir = InputBox(MsgStr, Target, DefRes)
+        WEPPDir = InputBox(MsgStr, Title, DefRes)
         Destination = IO.File.CreateText(ThisDir & "\GeoWEPPDirInfo.txt")
         Destination.WriteLine("Below is the GeoWEPP Directory")
         Destination.WriteLine(ThisDir)
@@ -423,7 +421,7 @@ L0:
         Destination.Close()
 
         Exit Sub
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: CDirIErr", , "AGW Internal Error")
     End Sub
 #End Region
@@ -434,7 +432,7 @@ L0:
     ''' code gets a fixed name chosen by LayerType.
     ''' </summary>
     Public Sub MapTextFile(ByVal SourceFile As String, ByVal LayerType As String)
-        On Error GoTo L0
+        On Error GoTo ErrHand
         Dim DesFile As String
         ' Every ".asc" in the path is replaced. A SourceFile without ".asc" gives the same path,
         ' and CreateText below then overwrites the source grid.
@@ -526,11 +524,11 @@ L0:
         Next
         WriteFile.Close()
         Exit Sub
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: MTxtErr", , "AGW Internal Error")
     End Sub
     Public Function FirstSixLines(ByRef NetworkFile As IO.StreamReader, ByRef X As Integer, ByRef Y As Integer) As String()
-        On Error GoTo L0
+        On Error GoTo ErrHand
         Dim Temstr As String
         Dim i As Integer
         Dim OutStr(5) As String
@@ -546,7 +544,7 @@ L0:
         FirstSixLines = OutStr
         Exit Function
 ' After the message the function returns Nothing.
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: 6lErr", , "AGW Internal Error")
     End Function
     ''' <summary>
@@ -556,7 +554,7 @@ L0:
     ''' values.
     ''' </summary>
     Public Sub CopyGRID(ByRef GRID(,) As Integer, ByRef File As IO.StreamReader, Optional ByVal Flag As Boolean = True)
-        On Error GoTo L0
+        On Error GoTo ErrHand
         Dim TempStr As String
         Dim TempNum() As Integer
         Dim i, j As Integer
@@ -576,7 +574,7 @@ L0:
             i += 1
         End While
         Exit Sub
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: CGridErr", , "AGW Internal Error")
         ' The caller gets the error too, so it writes nothing from a partial grid.
         Err.Raise(Err.Number, , Err.Description)
@@ -587,7 +585,7 @@ L0:
     ''' </summary>
     Public Function FindValue(ByVal Line As String, ByVal LineNumber As Integer) As Integer
         'Used on the first 6 lines of output grid to obtain the number of rows and columns in the catchment.
-        On Error GoTo L0
+        On Error GoTo ErrHand
         Dim TempStr As String
         Dim FindVal As Integer
         If LineNumber = 1 Then
@@ -598,7 +596,7 @@ L0:
         TempStr = TempStr.Trim
         FindVal = CInt(TempStr)
         Return FindVal - 1
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: FVErr", , "AGW Internal Error")
     End Function
     ''' <summary>
@@ -608,7 +606,7 @@ L0:
     ''' </summary>
     Public Function GetValues(ByVal Line As String) As Integer()
         'Line data is in order. Trim extra spaces and convert remaining single space into a commma
-        On Error GoTo L0
+        On Error GoTo ErrHand
         'Useful only when the first six lines of grid data are removed.
         Dim TempStr() As String
         Dim TempNum() As Integer
@@ -626,7 +624,7 @@ L0:
             TempNum(i) = CInt(TempStr(i))
         Next i
         Return TempNum
-L0:
+ErrHand:
         MsgBox("An error has occured. Error code: GVErr", , "AGW Internal Error")
     End Function
 #End Region

@@ -5,7 +5,7 @@
 Module Module1
 #Region "Create TMPDEM1.DAT"
     Sub CreateTMPDEM1DAT()
-        On Error GoTo L0
+        On Error GoTo ErrHand
         Dim tmpString, NoDataValueString, ColumnString, RowString As String
         Dim Values() As String
         Dim dem_values(,) As Double
@@ -63,7 +63,7 @@ Module Module1
             tmpString = sourcestream.ReadLine()
             tmpString = Trim(tmpString)
             ' Values must be separated by single spaces. A double space yields an empty entry,
-            ' CDbl fails and the handler at L0 runs.
+            ' CDbl fails and the handler at ErrHand runs.
             Values = Split(tmpString, " ")
             For j = 0 To numCols
                 dem_values(i, j) = CDbl(Values(j))
@@ -249,7 +249,7 @@ Module Module1
         Next
         deststream.Close()
         Exit Sub
-L0:
+ErrHand:
         ' Any failure, from a missing file to a short row, ends here with one message, dem.asc
         ' closed. A failure while writing can leave tmpdem1.dat partly written.
         If Not sourcestream Is Nothing Then sourcestream.Close()

@@ -40,16 +40,16 @@ Public Class OwnASCII
         Dim WorkingProjectDir_t As String
         Dim SelSoilFil, SelLandFil As String
         Dim CheckTFile As String
-        Dim addWard As IO.StreamWriter
+        Dim TaskWriter As IO.StreamWriter
         Dim AddAnotherFile, checkExistance As Boolean
         Dim filestring As String
-        Dim hist2 As Integer
+        Dim TopoCount As Integer
         Dim firstTime As Boolean
         'Setup file paths
         firstTime = True
         ' Every project and source path is built from this one capture of the current directory.
         CP = CurDir()
-        hist2 = 0
+        TopoCount = 0
         checkExistance = False
 
         Me.Hide()
@@ -74,9 +74,8 @@ Public Class OwnASCII
             Dim di As New IO.DirectoryInfo(WorkingProjectDir_t)
             If di.Exists Then
                 response = MsgBox("This directory already exists. Do you wish to delete it?", MsgBoxStyle.YesNo, "Directory Exists")
-                ' 6 is the Yes result. Answering No leaves firstTime True, so the loop asks for
-                ' another name.
-                If response = 6 Then
+                ' Answering No leaves firstTime True, so the loop asks for another name.
+                If response = MsgBoxResult.Yes Then
                     GWMeat.PrepDir(WorkingProjectDir_t)
                     firstTime = False
                 End If
@@ -92,21 +91,21 @@ Public Class OwnASCII
 
         'Create directory information file
         frmStat.txtStatus.AppendText("Copying Directory Information" & vbCrLf)
-        Dim sWard As IO.StreamWriter = IO.File.CreateText(WorkingProjectDir_t & "\GeoWEPPDirInfo.txt")
-        Dim rWard As IO.StreamReader = IO.File.OpenText(CP & "\GeoWEPPDirInfo.txt")
+        Dim DirInfoWriter As IO.StreamWriter = IO.File.CreateText(WorkingProjectDir_t & "\GeoWEPPDirInfo.txt")
+        Dim DirInfoReader As IO.StreamReader = IO.File.OpenText(CP & "\GeoWEPPDirInfo.txt")
         Dim DirCounter As Integer
         Dim textLine As String
         DirCounter = 0
         ' Exactly 11 lines are copied. The eighth line (DirCounter 7) is replaced by the new
         ' project folder, and any source lines after the eleventh are dropped.
         Do
-            textLine = rWard.ReadLine()
+            textLine = DirInfoReader.ReadLine()
             If DirCounter = 7 Then textLine = WorkingProjectDir_t
-            sWard.WriteLine(textLine)
+            DirInfoWriter.WriteLine(textLine)
             DirCounter = DirCounter + 1
         Loop Until DirCounter = 11
-        sWard.Close()
-        rWard.Close()
+        DirInfoWriter.Close()
+        DirInfoReader.Close()
 
         'Create NotDone file
         Dim nullfileP As String
@@ -143,7 +142,7 @@ Public Class OwnASCII
 
         'step 2 - SOIL
         response = MsgBox("Do you want to add a soil ASCII file?", MsgBoxStyle.YesNo, "Add Soil Layer?")
-        If response = 6 Then
+        If response = MsgBoxResult.Yes Then
             frmStat.txtStatus.AppendText("Load Soil Layer ...")
             dlg.InitialDirectory = CP
             ' The same dialog was used for the DEM, so without this reset a cancel would return
@@ -161,7 +160,7 @@ Public Class OwnASCII
                 frmStat.txtStatus.AppendText("Done." & vbCrLf)
 
                 response = MsgBox("Do you have a soilsmap.txt file?", MsgBoxStyle.YesNo, "Load Soilsmap.txt File")
-                If response = 6 Then
+                If response = MsgBoxResult.Yes Then
                     frmStat.txtStatus.AppendText("Load Soilsmap.txt ...")
                     dlg.InitialDirectory = CP
                     dlg.FileName = ""   'Reset last selection
@@ -179,7 +178,7 @@ Public Class OwnASCII
                         frmStat.txtStatus.AppendText("Done." & vbCrLf)
 
                         response = MsgBox("Do you have a soilsdb.txt file?", MsgBoxStyle.YesNo, "Load Soils Database File.")
-                        If response = 6 Then
+                        If response = MsgBoxResult.Yes Then
                             frmStat.txtStatus.AppendText("Load Soilsdb.txt ...")
                             dlg.InitialDirectory = CP
                             dlg.FileName = ""   'Reset last selection
@@ -221,7 +220,7 @@ Public Class OwnASCII
 
         'step 3 - LC
         response = MsgBox("Do you want to add a landuse ASCII file?", MsgBoxStyle.YesNo, "Add Land Coverage Layer?")
-        If response = 6 Then
+        If response = MsgBoxResult.Yes Then
             frmStat.txtStatus.AppendText("Load Landuse Layer ...")
             dlg.InitialDirectory = CP
             dlg.FileName = ""   'Reset last selection
@@ -236,7 +235,7 @@ Public Class OwnASCII
                 FileCopy(SelLandFil, WorkingProjectDir_t & "\landcov.asc")
                 frmStat.txtStatus.AppendText("Done." & vbCrLf)
                 response = MsgBox("Do you have a landcov.txt file?", MsgBoxStyle.YesNo, "Load Landcov.txt File")
-                If response = 6 Then
+                If response = MsgBoxResult.Yes Then
                     frmStat.txtStatus.AppendText("Load Landcov.txt ...")
                     dlg.InitialDirectory = CP
                     dlg.FileName = ""   'Reset last selection
@@ -252,11 +251,11 @@ Public Class OwnASCII
                     Else
                         FileCopy(CheckTFile, WorkingProjectDir_t & "\landcov.txt")
                         ' Only land use gets a legend file; the soil branch writes none.
-                        UserLegendFile((WorkingProjectDir_t & "\landcov.txt"), "Land")
+                        UserLegendFile(WorkingProjectDir_t & "\landcov.txt", "Land")
                         frmStat.txtStatus.AppendText("Done." & vbCrLf)
 
                         response = MsgBox("Do you have a landusedb.txt file?", MsgBoxStyle.YesNo, "Load Landuse Database File.")
-                        If response = 6 Then
+                        If response = MsgBoxResult.Yes Then
                             frmStat.txtStatus.AppendText("Load Landusedb.txt ...")
                             dlg.InitialDirectory = CP
                             dlg.FileName = ""   'Reset last selection
@@ -295,7 +294,7 @@ Public Class OwnASCII
 
         'after the layers do topos
         response = MsgBox("Do you want to add a Topo Image (TIFF)?", MsgBoxStyle.YesNo, "Add Topo Image?")
-        If response = 6 Then    'User wants to add a Topo Image
+        If response = MsgBoxResult.Yes Then    'User wants to add a Topo Image
             AddAnotherFile = True
             frmStat.txtStatus.AppendText("Load Topo Image (*.tif) ...")
             ' Each selected image is numbered in order, as Topo1.tif, Topo2.tif and so on. A
@@ -310,30 +309,30 @@ Public Class OwnASCII
                 addTopo.ShowDialog()          'Display Dialog Box
                 filestring = addTopo.FileName 'Get filename from user
                 If filestring <> Nothing Then 'If a file has been selected
-                    hist2 = hist2 + 1
-                    FileCopy(filestring, (WorkingProjectDir_t & "\Topo" & hist2 & ".tif"))
+                    TopoCount = TopoCount + 1
+                    FileCopy(filestring, WorkingProjectDir_t & "\Topo" & TopoCount & ".tif")
                     ' The world file is looked up beside the image with .tfw in place of .tif and
                     ' copied under the same number, so it stays paired with its image.
                     filePath = Replace(filestring, ".tif", ".tfw", , , CompareMethod.Text)
                     If File.Exists(filePath) Then
-                        FileCopy(filePath, (WorkingProjectDir_t & "\Topo" & hist2 & ".tfw"))
+                        FileCopy(filePath, WorkingProjectDir_t & "\Topo" & TopoCount & ".tfw")
                     End If
                 Else
                     AddAnotherFile = False
                 End If
                 'Ask user if they want to add another topo image to the workspace
                 response = MsgBox("Do you have another topo image to load?", MsgBoxStyle.YesNo, "Another Topo Image?")
-                If response <> 6 Then 'User says they don't want to load a Topo Image
+                If response <> MsgBoxResult.Yes Then 'User says they don't want to load a Topo Image
                     AddAnotherFile = False
                 End If
             End While
             frmStat.txtStatus.AppendText("Done." & vbCrLf)
         End If
         ' The second line holds the number of topo images copied, which is 0 when none were added.
-        addWard = IO.File.CreateText(WorkingProjectDir_t & "\task.txt")
-        addWard.WriteLine("Own Data")
-        addWard.WriteLine(hist2)
-        addWard.Close()
+        TaskWriter = IO.File.CreateText(WorkingProjectDir_t & "\task.txt")
+        TaskWriter.WriteLine("Own Data")
+        TaskWriter.WriteLine(TopoCount)
+        TaskWriter.Close()
 
         'step 4 - now all the extra reports
         frmStat.txtStatus.AppendText("Creating Stream Networks" & vbCrLf)
@@ -396,11 +395,11 @@ ASCIIErr:
         Dim nameT, foldLeg, PrVal As String
         Dim strArray() As String
         Dim arrayCount, i As Integer
-        Dim blowcount As Boolean
+        Dim FirstLine As Boolean
 
         ' On error a message is shown, after any reader or writer already opened is closed.
         On Error GoTo ULegErr
-        blowcount = True
+        FirstLine = True
         foldLeg = "<p>"
         fileR = File.OpenText(SrcFile)
         nameT = Replace(SrcFile, ".txt", "legend.txt")
@@ -410,9 +409,9 @@ ASCIIErr:
         While fileR.Peek <> -1
             ' The first line is a column header and is skipped once, before the first data line is
             ' read.
-            If blowcount = True Then
+            If FirstLine = True Then
                 PrVal = fileR.ReadLine()
-                blowcount = False
+                FirstLine = False
             End If
             PrVal = fileR.ReadLine()
             ' A blank line, or the end of a file that holds only the header, has no code.

@@ -6,13 +6,9 @@ Public Class Wizard
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Shared by all the link handlers. Each handler overwrites both fields before using them.
+    ''' Shared by all the link handlers. Each handler sets it before using it.
     ''' </summary>
     Private webpage As String
-    ''' <summary>
-    ''' True when Shell returned a nonzero process ID.
-    ''' </summary>
-    Private ret As Boolean
 
     Public Sub New()
         MyBase.New()
@@ -51,8 +47,8 @@ Private Sub cmdLdASCII_Click(ByVal sender As System.Object, ByVal e As System.Ev
         On Error GoTo ErrHand
         ' This form is only hidden, not closed, so it stays alive behind the new window.
         Me.Hide()
-        Dim KFForm As New OwnASCII
-        KFForm.Show()
+        Dim OwnDataForm As New OwnASCII
+        OwnDataForm.Show()
 
         Exit Sub
 ErrHand:
@@ -94,9 +90,8 @@ Private Sub cmdUSDALink_Click(ByVal sender As System.Object, ByVal e As System.E
         On Error GoTo ErrHand
 
         webpage = "explorer http://forest.moscowfsl.wsu.edu/fswepp"
-        ' Explorer is handed the address to open, and style 3 opens its window maximized with
-        ' focus.
-        ret = Shell(webpage, 3) <> 0
+        ' Explorer is handed the address to open.
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: FSWEPPLink", , "AGW Internal Error")
@@ -105,7 +100,7 @@ ErrHand:
     Private Sub cmdJFSLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdJFSLink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://jfsp.nifc.gov/index.html"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: JFSLink", , "AGW Internal Error")
@@ -114,7 +109,7 @@ ErrHand:
     Private Sub cmdCASLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCASLink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://landscape-lab.example/"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: CASLink", , "AGW Internal Error")
@@ -123,7 +118,7 @@ ErrHand:
     Private Sub cmdARSLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdARSLink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://topsoil.nserl.purdue.edu/nserlweb/weppmain/wepp.html"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: ARSLink", , "AGW Internal Error")
@@ -132,7 +127,7 @@ ErrHand:
     Private Sub cmdBLMLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBLMLink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://www.ntc.blm.gov/"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: BLMLink", , "AGW Internal Error")
@@ -141,7 +136,7 @@ ErrHand:
     Private Sub cmdUSFWLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUSFWLink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://www.fws.gov/fire/"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: USFSLink", , "AGW Internal Error")
@@ -150,7 +145,7 @@ ErrHand:
     Private Sub cmdBIALink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBIALink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://www.doi.gov/bureau-indian-affairs.html"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: DOILink", , "AGW Internal Error")
@@ -159,7 +154,7 @@ ErrHand:
     Private Sub cmdUSParkLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUSParkLink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://www.nps.gov/applications/fire/index.cfm"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: NPLink", , "AGW Internal Error")
@@ -168,16 +163,16 @@ ErrHand:
     Private Sub cmdUSGSLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUSGSLink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://www.usgs.gov/"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: USGSLink", , "AGW Internal Error")
     End Sub
 
-    Private Sub cmdGWLink_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGWLink.Click
+    Private Sub cmdGWLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGWLink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://geowepp.example/geowepp"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
         Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: GWLink", , "AGW Internal Error")
@@ -186,7 +181,7 @@ ErrHand:
     Private Sub cmdEPALink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEPALink.Click
         On Error GoTo ErrHand
         webpage = "explorer http://www.epa.gov/waterspace/toolpage.html#geowepp"
-        ret = Shell(webpage, 3) <> 0
+        Shell(webpage, AppWinStyle.MaximizedFocus)
 Exit Sub
 ErrHand:
         MsgBox("An error has occured. Error code: EPALink", , "AGW Internal Error")
