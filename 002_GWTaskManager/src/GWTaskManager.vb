@@ -403,7 +403,7 @@ ChHPErr:
         ' yes.txt is removed first and written only when a project was produced, so a file left
         ' from an earlier click is never taken as success.
         On Error GoTo WOHErr
-        Dim cmd As String, WEPPloc As String
+        Dim WEPPProject As String, prjHill As String
         Dim Hillnum As String = ""
         Hillnum = CheckCellData(WorkingDir, X, Y)
         If System.IO.File.Exists(WorkingDir & "yes.txt") Then
@@ -418,7 +418,7 @@ ChHPErr:
                 Dim slpWEPP As String = WEPPDir & "DATA\SLOPES\chan_" & Hillnum & ".slp"
                 FileCopy(slp, slpWEPP)
                 Dim prjChannel As String = WorkingDir & "chan_" & Hillnum & ".prj"
-                cmd = WEPPDir & "Data\Projects\geowepp.prj"
+                WEPPProject = WEPPDir & "Data\Projects\geowepp.prj"
 
                 'Read info from the slope file to make a project file
                 Dim objReader As System.IO.StreamReader = System.IO.File.OpenText(slp)
@@ -505,13 +505,13 @@ ChHPErr:
 
                 ' The generated channel project replaces geowepp.prj in the projects folder under
                 ' WEPPDir.
-                FileCopy(prjChannel, cmd)
+                FileCopy(prjChannel, WEPPProject)
             Else 'This point clicked is a hillslope
                 slp = WorkingDir & "hill_" & Hillnum & ".slp"
                 Dim slpWEPP As String = WEPPDir & "DATA\SLOPES\hill_" & Hillnum & ".slp"
                 FileCopy(slp, slpWEPP)
-                WEPPloc = WorkingDir & "hill_" & Hillnum & ".prj"
-                cmd = WEPPDir & "Data\Projects\geowepp.prj"
+                prjHill = WorkingDir & "hill_" & Hillnum & ".prj"
+                WEPPProject = WEPPDir & "Data\Projects\geowepp.prj"
 
                 'Read info from the slope file to make a project file
                 Dim objReader As System.IO.StreamReader = System.IO.File.OpenText(slp)
@@ -527,8 +527,8 @@ ChHPErr:
                 objReader.Close()
 
                 'Read from the project file 
-                Dim site As System.IO.StreamReader = System.IO.File.OpenText(WEPPloc)
-                Dim filef As System.IO.StreamWriter = System.IO.File.CreateText(cmd)
+                Dim site As System.IO.StreamReader = System.IO.File.OpenText(prjHill)
+                Dim filef As System.IO.StreamWriter = System.IO.File.CreateText(WEPPProject)
                 ' Copies the first 36 lines of hill_N.prj and overwrites fixed positions. The file
                 ' must keep the comment at index 1, name at 4, comment text at 6, length at 10,
                 ' block name at 12 and distances at 20 and 27.
@@ -571,9 +571,9 @@ ChHPErr:
                 filef.Close()
                 site.Close()
             End If
-            Dim site1 As System.IO.StreamWriter = System.IO.File.CreateText(WorkingDir & "yes.txt")
-            site1.WriteLine("yes")
-            site1.Close()
+            Dim YesFile As System.IO.StreamWriter = System.IO.File.CreateText(WorkingDir & "yes.txt")
+            YesFile.WriteLine("yes")
+            YesFile.Close()
         Else 'Point is outside the watershed
             MsgBox("You have selected a point outside the watershed.", MsgBoxStyle.ApplicationModal + MsgBoxStyle.OKOnly, "Must Choose A Hillslope or Channel!")
         End If
@@ -925,7 +925,7 @@ NTValERR:
             If System.IO.File.Exists(strpath) Then 'If the flow path grid exists convert it
                 AbsFFolder = WorkingDir & "AbsSL_" & result
                 If FolderExists(AbsFFolder) = True Then AbsFFolder = WorkingDir & "AbsSL_" & Replace(result, "h", "m")
-                Dim SourceFile As String = WorkingDir & "weppfloss.asc"
+                Dim DestFile As String = WorkingDir & "weppfloss.asc"
                 start = True
                 Prompt = "Please specify a name for the Onsite Assessment.  No Spaces or commas."
                 While start = True
@@ -948,7 +948,7 @@ NTValERR:
                 End While
                 ' strname1 only names the reports and the gridnames entries; the converted grid
                 ' always goes to weppfloss.asc.
-                ConvertToTValue(SourceFile, strpath, TValueNum, UseEng)
+                ConvertToTValue(DestFile, strpath, TValueNum, UseEng)
                 Dim strDest As String = WorkingDir & "Reports\" & strname1 & "_summary.txt"
 
                 Dim strsource As String = WorkingDir & "summary.txt"
@@ -958,7 +958,7 @@ NTValERR:
             start = True
             strpath = WorkingDir & "watershed.arc"
             If System.IO.File.Exists(strpath) Then 'If the water grid exists, convert it.
-                Dim SourceFile As String = WorkingDir & "wepploss.asc"
+                Dim DestFile As String = WorkingDir & "wepploss.asc"
                 AbsSYFolder = WorkingDir & "AbsSY_" & result
                 If FolderExists(AbsSYFolder) = True Then
                     AbsSYFolder = WorkingDir & "AbsSY_" & Replace(result, "h", "m")
@@ -982,17 +982,17 @@ NTValERR:
                         Prompt = "File exists. Please specify a different name for the Offsite Assessment."
                     End If
                 End While
-                ConvertToTValue(SourceFile, strpath, TValueNum, UseEng)
+                ConvertToTValue(DestFile, strpath, TValueNum, UseEng)
                 Dim strfilem As String = WorkingDir & "tempoffsite.txt"
                 Dim OfSite As System.IO.StreamWriter = System.IO.File.CreateText(strfilem)
-                Dim filewepperror As String = WorkingDir & "ww2output.txt"
-                Dim Required As System.IO.StreamReader = System.IO.File.OpenText(filewepperror)
+                Dim OutputFile As String = WorkingDir & "ww2output.txt"
+                Dim OutputReader As System.IO.StreamReader = System.IO.File.OpenText(OutputFile)
                 Dim lineNum As Integer = 0
                 Dim boolAve As Boolean = False
                 ' Copies everything after the line ending with AVERAGE ANNUAL VALUES FOR WATERSHED
                 ' into tempoffsite.txt, behind a title line.
-                While Required.Peek <> -1
-                    strLine = Required.ReadLine
+                While OutputReader.Peek <> -1
+                    strLine = OutputReader.ReadLine
                     If boolAve = True Then
                         OfSite.WriteLine(strLine)
                     End If
@@ -1003,52 +1003,52 @@ NTValERR:
                         boolAve = True
                     End If
                 End While
-                Required.Close()
+                OutputReader.Close()
                 OfSite.Close()
 
                 Dim NumLines As Integer = 0, NumLinesC As Integer = 0
-                Dim filewepperror2 As String = WorkingDir & "topaz2wepp.txt"
-                Dim Required2 As System.IO.StreamReader = System.IO.File.OpenText(filewepperror2)
-                While Required2.Peek <> -1
+                Dim TopazFile As String = WorkingDir & "topaz2wepp.txt"
+                Dim TopazReader As System.IO.StreamReader = System.IO.File.OpenText(TopazFile)
+                While TopazReader.Peek <> -1
                     NumLines += 1
-                    Dim Desktopsource As String = Required2.ReadLine
-                    If Desktopsource.Chars(0) = "#" Then
+                    Dim TopazLine As String = TopazReader.ReadLine
+                    If TopazLine.Chars(0) = "#" Then
                         NumLinesC = NumLines
                     End If
                 End While
-                Required2.Close()
+                TopazReader.Close()
                 'ReDim in the array will find the number of entries in the coorisping arrays that could then be used in the three arrays below.
                 'The three below arrays are used to hold the information being read from topaz2wepp.txt
                 Dim hill(NumLinesC - 2, 3) As String, chan(NumLines - NumLinesC, 3) As String
                 Dim temp2 As String()
                 ReDim temp2(3)
                 Dim output(6) As String 'The second array is used to read info from summary.txt and adjust it so the Hill info can be better read
-                Required2 = System.IO.File.OpenText(filewepperror2)
+                TopazReader = System.IO.File.OpenText(TopazFile)
                 Dim row As Integer
                 For row = 1 To NumLines
-                    Dim Desktopsource As String = Required2.ReadLine
+                    Dim TopazLine As String = TopazReader.ReadLine
                     ' Fields are separated by three spaces. Column 0 is the subwta number and
                     ' column 1 the number used in the summary.
                     If row > 1 And row < NumLinesC Then
-                        Desktopsource = Trim(Desktopsource)
-                        Desktopsource = Replace(Desktopsource, "   ", ",")
-                        temp2 = Desktopsource.Split(",")
+                        TopazLine = Trim(TopazLine)
+                        TopazLine = Replace(TopazLine, "   ", ",")
+                        temp2 = TopazLine.Split(",")
                         Dim col As Integer
                         For col = 0 To 2
                             hill(row - 2, col) = temp2(col)
                         Next col
                     End If
                     If row > NumLinesC Then
-                        Desktopsource = Trim(Desktopsource)
-                        Desktopsource = Replace(Desktopsource, "   ", ",")
-                        temp2 = Desktopsource.Split(",")
+                        TopazLine = Trim(TopazLine)
+                        TopazLine = Replace(TopazLine, "   ", ",")
+                        temp2 = TopazLine.Split(",")
                         Dim col As Integer
                         For col = 0 To 2
                             chan(row - NumLinesC - 1, col) = temp2(col)
                         Next col
                     End If
                 Next row
-                Required2.Close()
+                TopazReader.Close()
 
 
                 Dim strfile As String = WorkingDir & "Reports\" & strname1 & "_summary.txt"
