@@ -1369,7 +1369,7 @@ CFlowErr:
 
     'Creates .pnt file to be used to make a subwatershed
     Sub CreateSubCatch(ByVal WorkingDir As String, ByVal PointX As String, ByVal PointY As String)
-        Dim okcell As Integer, i As Boolean = True
+        Dim okcell As Integer
         On Error GoTo CSubErr
 
         ' PointX and PointY are passed on by reference. On success they hold the snapped cell
@@ -1394,23 +1394,23 @@ CFlowErr:
 
             ' Files from an earlier run are removed so they are not picked up again.
             Dim tmpfile As String = WorkingDir & "tmpdem1.pnt"
-            If System.IO.File.Exists(tmpfile) = i Then
+            If System.IO.File.Exists(tmpfile) Then
                 System.IO.File.Delete(tmpfile)
             End If
             tmpfile = WorkingDir & "bluebook.f81"
-            If System.IO.File.Exists(tmpfile) = i Then
+            If System.IO.File.Exists(tmpfile) Then
                 System.IO.File.Delete(tmpfile)
             End If
             tmpfile = WorkingDir & "bluebook.f80"
-            If System.IO.File.Exists(tmpfile) = i Then
+            If System.IO.File.Exists(tmpfile) Then
                 System.IO.File.Delete(tmpfile)
             End If
             tmpfile = WorkingDir & "bluebook.sum"
-            If System.IO.File.Exists(tmpfile) = i Then
+            If System.IO.File.Exists(tmpfile) Then
                 System.IO.File.Delete(tmpfile)
             End If
             tmpfile = WorkingDir & "subwta.asc"
-            If System.IO.File.Exists(tmpfile) = i Then
+            If System.IO.File.Exists(tmpfile) Then
                 System.IO.File.Delete(tmpfile)
             End If
             Dim Zone As String
@@ -1432,16 +1432,16 @@ CFlowErr:
 
             Dim Point As String
             Point = "Point: " & PointX & " " & PointY
-            Dim objFile5 As String = WorkingDir & "tmpdem1.pnt"
-            Dim objS5 As System.IO.StreamWriter = System.IO.File.CreateText(objFile5)
-            objS5.WriteLine(Point)
-            objS5.Close()
+            Dim PntFile As String = WorkingDir & "tmpdem1.pnt"
+            Dim PntWriter As System.IO.StreamWriter = System.IO.File.CreateText(PntFile)
+            PntWriter.WriteLine(Point)
+            PntWriter.Close()
 
             ' This is a positional record. The point and zone are spliced in without padding, so
             ' their lengths move the later fields.
             Dim strTemp As String = "      *81*    Point:                        0" & PointX & "0000" & PointY & "0000" & Zone & ""
-            Dim objFile3 As String = WorkingDir & "bluebook.f81"
-            Dim objStream As System.IO.StreamWriter = System.IO.File.CreateText(objFile3)
+            Dim F81File As String = WorkingDir & "bluebook.f81"
+            Dim objStream As System.IO.StreamWriter = System.IO.File.CreateText(F81File)
             objStream.WriteLine(strTemp)
             objStream.Close()
             ' The batch uses relative names, so the current directory must be WorkingDir.
