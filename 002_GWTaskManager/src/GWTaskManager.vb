@@ -10,11 +10,10 @@ Module GWTaskManager
     <STAThread()> Sub Main()
         On Error GoTo MainErr
         Dim TaskName As String
-        Dim DirName As String, Command As String
-        Dim Name As String, PointX As String, PointY As String, ReRun As String
+        Dim PointX As String, PointY As String, ReRun As String
         Dim csa As String, mscl As String
-        Dim WEPPDir As String, Onsite As String, Offsite As String, MName As String, BName As String
-        Dim NewTVal As String, UseEng As String, FullPath As String, NLayer As String, NewCol As String
+        Dim WEPPDir As String, Onsite As String, Offsite As String
+        Dim NewTVal As String, UseEng As String, FullPath As String, NLayer As String
         Dim FilePath As String = CurDir() & "\" & "task.txt"
         Dim objReader As System.IO.StreamReader
         objReader = System.IO.File.OpenText(FilePath)
@@ -1543,7 +1542,7 @@ FldExErr:
         End If
 
         Dim Landuse As String, Soil As String, Climate As String, line As String
-        Dim Weppnum As Integer, strsource As String, Hillinfo() As String, strarray() As String
+        Dim Weppnum As Integer, strMessage As String, Hillinfo() As String, strarray() As String
         ' The first line of topaz2wepp.txt is skipped, and fields are split on three spaces.
         ' Weppnum stays 0 when no line matches.
         Dim sourcefile As System.IO.StreamReader = System.IO.File.OpenText(WorkingDir & "topaz2wepp.txt")
@@ -1578,13 +1577,12 @@ FldExErr:
         End While
         sourcefile.Close()
 
-        strsource = "Topaz Hill Number: " & Hillnum & Chr(13) & Chr(10)
-        strsource &= "WEPP Hill Number: " & Weppnum & Chr(13) & Chr(10)
-        strsource &= "Climate: " & Climate & Chr(13) & Chr(10)
-        strsource &= "Land Management: " & Landuse & Chr(13) & Chr(10)
-        strsource &= "Soil: " & Soil
-        Dim a As Integer
-        a = MsgBox(strsource, MsgBoxStyle.OKOnly, "Selected Hill Parameters")
+        strMessage = "Topaz Hill Number: " & Hillnum & Chr(13) & Chr(10)
+        strMessage &= "WEPP Hill Number: " & Weppnum & Chr(13) & Chr(10)
+        strMessage &= "Climate: " & Climate & Chr(13) & Chr(10)
+        strMessage &= "Land Management: " & Landuse & Chr(13) & Chr(10)
+        strMessage &= "Soil: " & Soil
+        MsgBox(strMessage, MsgBoxStyle.OKOnly, "Selected Hill Parameters")
         System.IO.File.Delete(WorkingDir & "NotDone.txt")
         Exit Sub
 HInfoErr:
