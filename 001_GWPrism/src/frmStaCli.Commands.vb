@@ -85,25 +85,25 @@ ECHelpStaCli:
     Private Sub cmdGoPrism_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGoPrism.Click
 
         On Error GoTo ECGoPrism
-        Dim I As Boolean
+        Dim IsNumber As Boolean
         Dim OrigStaMonData(12) As String
 
         ' The grid is only rebuilt when the latitude or longitude differs from the original.
         ' Otherwise the grid is shown as it was left the last time.
         If (lblMLat.Text <> lblOLat.Text) Or (lblMLong.Text <> lblOLong.Text) Then 'if sta li changed...
-            I = IsNumeric(lblMLat.Text) 'DETERMINING THAT LAT AND LONG ARE NUMBER
-            If I = False Then
+            IsNumber = IsNumeric(lblMLat.Text) 'DETERMINING THAT LAT AND LONG ARE NUMBER
+            If IsNumber = False Then
                 MsgBox("The latitude you entered is not a number. Please try again.", MsgBoxStyle.Critical, "Latitude is Not in Number Format") 'latitude not a number
                 lblMLat.Text = lblOLat.Text 'resets lblMLat to its original number if it is not a number
                 Exit Sub
-            End If 'I = False
+            End If 'IsNumber = False
 
-            I = IsNumeric(lblMLong.Text)
-            If I = False Then
+            IsNumber = IsNumeric(lblMLong.Text)
+            If IsNumber = False Then
                 MsgBox("The longitude you entered is not a number. Please try again.", MsgBoxStyle.Critical, "Longitude is Not in Number Format") 'longitude not a number
                 lblMLong.Text = lblOLong.Text 'resets lblMLong to its original number if it is not a number
                 Exit Sub
-            End If 'I = False
+            End If 'IsNumber = False
 
             ' On any failed check the modified label goes back to the original value and the form
             ' stays open.
